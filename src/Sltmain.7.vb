@@ -4,12 +4,6 @@ Option Explicit On
 Partial Public Class Sltmain
     Inherits System.Windows.Forms.Form
 
-    Private Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As UInteger, ByVal hwndCallback As Integer) As Integer
-
-    Public Property SampleRate As Integer
-    Public Property BitperSample As Integer
-    Public Property Channels As Short
-
     ''' <summary>
     ''' Stop breaks into the debugger when a reel's SD value differs from its SX value; each reel is
     ''' checked on its own.
