@@ -280,7 +280,7 @@ Module A_main
         Next
 
         BackBtHyo = True : BackBtSyu = 0 : BackGamUse = False : BackGamFNM = ""
-        BackMiHyo = False : BackMiSyu = 0 : UpGamUse = False : UpGamFnm = ""
+        BackMiHyo = True : BackMiSyu = 0 : UpGamUse = False : UpGamFnm = ""
         TkGamUse = False : TkGamFnm = "" : WaitSndUse = False : WaitSndFnm = "" : TkTime = 30 : WaitTime = 30
 
         WakuUse = True : WakuW = 6 : WakuInt1 = 10 : WakuInt2 = 20 : WakuInt3 = 30
