@@ -31,6 +31,26 @@ Module A_uty
         mciSendString("close SltWait", "", 0, 0)
     End Sub
 
+    ''' <summary>Plays the standby sound over and over while the standby screen shows.</summary>
+    Public Sub WaitSndGO()
+        If WaitSndUse = False Or Trim(WaitSndFnm) = "" Then Exit Sub
+        mciSendString(String.Format("open ""{0}"" alias SltWait", WaitSndFnm), "", 0, 0)
+        mciSendString("play SltWait repeat", "", 0, 0)
+    End Sub
+
+    ''' <summary>
+    ''' Gives a label the font face, bold and italic, text colour and background colour of a
+    ''' settings group, at the given size.
+    ''' </summary>
+    Public Sub LabelStyle(ByVal LB As Label, ByVal FontName As String, ByVal Bold As Boolean, ByVal Italic As Boolean, ByVal ForeCol As Integer, ByVal BackCol As Integer, ByVal Size As Single)
+        Dim Style As FontStyle = FontStyle.Regular
+        If Bold Then Style = Style Or FontStyle.Bold
+        If Italic Then Style = Style Or FontStyle.Italic
+        LB.Font = New Font(FontName, Size, Style)
+        LB.ForeColor = ColorTranslator.FromWin32(ForeCol)
+        LB.BackColor = ColorTranslator.FromWin32(BackCol)
+    End Sub
+
     Public Class CtrlArr
         ''' <summary>The index of a control in a control array, -1 when it is not there.</summary>
         Public Shared Function GetIndex(ByVal sender As Object, ByVal Arr As Array) As Integer
