@@ -4,13 +4,15 @@ Imports System.Reflection
 
 ''' <summary>
 ''' Answers the program's message boxes during a test: each box shown is recorded as
-''' "caption|text" and closed with the next queued answer, else Yes (OK for the caller).
+''' "caption|text" and closed with the next queued answer, else Yes (OK for the caller). The drawing's result screens
+''' are recorded as "name|LB1 text" and closed.
 ''' </summary>
 Friend NotInheritable Class MsgAnswer
     Implements IDisposable
 
     Public ReadOnly Shown As New List(Of String)
     Public ReadOnly Answers As New Queue(Of DialogResult)
+    Public CloseScreens As Boolean = True
     Private WithEvents Tmr As New Timer With {.Interval = 30}
 
     Public Sub New(ParamArray answers() As DialogResult)
@@ -22,7 +24,14 @@ Friend NotInheritable Class MsgAnswer
 
     Private Sub Tmr_Tick(sender As Object, e As EventArgs) Handles Tmr.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name <> "MessageBoxForm" OrElse Not f.Visible Then Continue For
+            If Not f.Visible Then Continue For
+            If CloseScreens AndAlso {"SltHyo", "SltHyo_mlt", "SltHyo_Tk", "Ata_hyo"}.Contains(f.Name) Then
+                Dim lb = f.Controls.Find("LB1", True)
+                Shown.Add(f.Name & "|" & If(lb.Length > 0, lb(0).Text, ""))
+                f.Close()
+                Continue For
+            End If
+            If f.GetType().Name <> "MessageBoxForm" Then Continue For
             Dim text = f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic) _
                 .Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) CStr(fi.GetValue(f))) _
                 .FirstOrDefault(Function(s) Not String.IsNullOrEmpty(s) AndAlso s <> f.Text)
@@ -30,6 +39,17 @@ Friend NotInheritable Class MsgAnswer
             f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.Yes)
         Next
     End Sub
+
+    ''' <summary>Handles events until the condition holds or the seconds pass; False on time out.</summary>
+    Public Shared Function PumpUntil(cond As Func(Of Boolean), seconds As Integer) As Boolean
+        Dim fin = Now.AddSeconds(seconds)
+        Do Until cond()
+            If Now > fin Then Return False
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return True
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Tmr.Dispose()
