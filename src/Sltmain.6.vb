@@ -423,6 +423,8 @@ Dim a, Y As Integer
         SD1 = Y : SD2 = Y : SD3 = Y
     End If
     '確率調整２とWrite
+    ' From the saved state again, so that the last pass of 確率調整_R1 is not booked as well.
+    Call RndRelRead_MAIN()
     確率調整_R2()
     確率変更計算()
     'Write Rnd

@@ -52,7 +52,9 @@ Public Class DrawingTests
             Assert.Equal(3, logM.Count)
             Assert.All(logM, Sub(r) Assert.Equal("M03", r.DR1))
 
+            ' A batch of MltUse 1 is booked once, by its best result: here all of it loses.
             MltUse = 1
+            RndSetRead() : Array.Clear(KAK_P1, 0, 16) : RndSetWrite()
             Key(m, Keys.Right)
             Key(m, Keys.Return)
             m.Close()
