@@ -37,6 +37,7 @@ Partial Class S_rnd2
         Me.DG1.AllowUserToAddRows = False
         Me.DG1.AllowUserToDeleteRows = False
         Me.DG1.RowHeadersVisible = False
+        Me.DG1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.CK1.AutoSize = True
         Me.CK1.Location = New System.Drawing.Point(20, 324)
         Me.CK1.Name = "CK1"
