@@ -641,11 +641,12 @@ Dim WT As Boolean
         'その後１位になったときの抽選番号を書く
         WT = False
         RY = 1
-        ' Records after the summary go to TyuNum+1 onward. The first draw equal to WIN_NO is
-        ' skipped because the summary already holds it. For example, draws 3, 99, 3 with WIN_NO 3
-        ' give a summary, then 99 at TyuNum+1 and 3 at TyuNum+2.
+        ' Records after the summary go to TyuNum+1 onward. The first draw equal to the summary's
+        ' result (WIN_NO, or 99 for a loss) is skipped because the summary already holds it. For
+        ' example, draws 3, 99, 3 with WIN_NO 3 give a summary, then 99 at TyuNum+1 and 3 at
+        ' TyuNum+2.
         For RX = 1 To MltGoSuu
-            If AtaMlt(RX) = WIN_NO And WT = False Then WT = True : Continue For
+            If AtaMlt(RX) = If(WIN_NO <= 16, WIN_NO, 99) And WT = False Then WT = True : Continue For
             RT.DRX1 = "1"
             RT.DR2 = Trim(Str(AtaMlt(RX)))
             FilePut(FLNO, RT, TyuNum + RY)

@@ -23,14 +23,14 @@ Friend Module Drawing
         Invoke(m, "Sltmain_KeyDown", m, New KeyEventArgs(k))
     End Sub
 
-    ''' <summary>The records of the drawing log.</summary>
+    ''' <summary>The records written in the drawing log.</summary>
     Public Function LogRecords() As List(Of RTDATA)
         Dim list As New List(Of RTDATA)
         Dim rt As New RTDATA
         FileOpen(9, LogFlName, OpenMode.Random, OpenAccess.Read, , Len(rt))
         For i = 1 To CInt(LOF(9) / Len(rt))
             FileGet(9, rt, i)
-            list.Add(rt)
+            If rt.DRX1 = "1" Then list.Add(rt)
         Next
         FileClose(9)
         Return list

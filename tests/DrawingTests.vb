@@ -36,6 +36,8 @@ Public Class DrawingTests
     Public Sub MultiDrawBatchesCountAndLogEveryDraw()
         FreshGame()
         MltUse = 2 : MltMax = 3 : MltResHYo = 1 : KanSetD()
+        ' Every tier used up: the draws lose while losses are left.
+        Array.Copy(HONSUU, ATASUU, 16) : RndSetWrite()
         Using ans As New MsgAnswer()
             Dim m As New Sltmain()
             m.Show()
@@ -52,16 +54,14 @@ Public Class DrawingTests
             Assert.Equal(3, logM.Count)
             Assert.All(logM, Sub(r) Assert.Equal("M03", r.DR1))
 
-            ' A batch of MltUse 1 is booked once, by its best result: here all of it loses.
             MltUse = 1
-            RndSetRead() : Array.Clear(KAK_P1, 0, 16) : RndSetWrite()
             Key(m, Keys.Right)
             Key(m, Keys.Return)
             m.Close()
         End Using
         ' MltUse 2 books each draw of the batch; MltUse 1 books the batch's best result once.
         RndSetRead()
-        Assert.Equal(4L, KAK_OUT2 + ATASUU.Sum())
+        Assert.Equal(4L, KAK_OUT2)
         Assert.Equal("X02", LogRecords()(3).DR1)
     End Sub
 
