@@ -55,7 +55,7 @@ Public Class S_sp2
     Private Sub CmdS1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdS1.Click
         Dim DL As New OpenFileDialog()
         With DL
-            .Filter = "画像ﾌｧｲﾙ(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG|すべてのファイル(*.*)|*.*"
+            .Filter = "画像ﾌｧｲﾙ(BMP/GIF/JPG/PNG)|*.bmp;*.gif;*.jpg;*.png|すべてのファイル(*.*)|*.*"
             .RestoreDirectory = True
             If .ShowDialog() = DialogResult.OK Then TXT1.Text = .FileName
         End With

@@ -43,7 +43,7 @@ Public Class S_sp3
     Private Sub CmdS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdS3.Click, CmdS4.Click, CmdS5.Click
         Dim DL As New OpenFileDialog()
         With DL
-            .Filter = "ｻｳﾝﾄﾞﾌｧｲﾙ(WAV/MIDI/MP3)|*.WAV;*.MID;*.MP3|すべてのﾌｧｲﾙ(*.*)|*.*"
+            .Filter = "ｻｳﾝﾄﾞﾌｧｲﾙ(WAV/MIDI/MP3)|*.wav;*.mid;*.mp3|すべてのﾌｧｲﾙ(*.*)|*.*"
             .RestoreDirectory = True
             If .ShowDialog() = DialogResult.OK Then
                 Me.Controls("TXT" & CtrlArr.GetIndex(sender, {CmdS3, CmdS4, CmdS5}) + 3).Text = .FileName

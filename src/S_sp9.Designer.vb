@@ -29,7 +29,7 @@ Partial Class S_sp9
         '
         Me.GB1.Location = New System.Drawing.Point(12, 12)
         Me.GB1.Name = "GB1"
-        Me.GB1.Size = New System.Drawing.Size(300, 90)
+        Me.GB1.Size = New System.Drawing.Size(310, 90)
         Me.GB1.Text = "ドラムの大きさ"
         Me.GB1.Controls.Add(Me.OPS1)
         Me.GB1.Controls.Add(Me.OPS2)
@@ -45,21 +45,21 @@ Partial Class S_sp9
         Me.OPS2.Name = "OPS2"
         Me.OPS2.Text = "指定"
         Me.OPS2.UseVisualStyleBackColor = True
-        Me.NUMS.Location = New System.Drawing.Point(90, 54)
+        Me.NUMS.Location = New System.Drawing.Point(110, 54)
         Me.NUMS.Maximum = New Decimal(New Integer() {9999, 0, 0, 0})
         Me.NUMS.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.NUMS.Name = "NUMS"
         Me.NUMS.Size = New System.Drawing.Size(70, 22)
         Me.LBS.AutoSize = True
-        Me.LBS.Location = New System.Drawing.Point(166, 58)
+        Me.LBS.Location = New System.Drawing.Point(186, 58)
         Me.LBS.Name = "LBS"
-        Me.LBS.Text = "ドット (1コマの幅)"
+        Me.LBS.Text = "ドット (1コマ)"
         '
         'GB2: DrmPlaceA, DrmPlaceX, DrmPlaceY
         '
         Me.GB2.Location = New System.Drawing.Point(12, 112)
         Me.GB2.Name = "GB2"
-        Me.GB2.Size = New System.Drawing.Size(300, 90)
+        Me.GB2.Size = New System.Drawing.Size(310, 90)
         Me.GB2.Text = "ドラムの位置"
         Me.GB2.Controls.Add(Me.OPP1)
         Me.GB2.Controls.Add(Me.OPP2)
@@ -78,18 +78,18 @@ Partial Class S_sp9
         Me.OPP2.Text = "指定"
         Me.OPP2.UseVisualStyleBackColor = True
         Me.LBX.AutoSize = True
-        Me.LBX.Location = New System.Drawing.Point(90, 58)
+        Me.LBX.Location = New System.Drawing.Point(100, 58)
         Me.LBX.Name = "LBX"
         Me.LBX.Text = "X"
-        Me.NUMX.Location = New System.Drawing.Point(106, 54)
+        Me.NUMX.Location = New System.Drawing.Point(120, 54)
         Me.NUMX.Maximum = New Decimal(New Integer() {9999, 0, 0, 0})
         Me.NUMX.Name = "NUMX"
         Me.NUMX.Size = New System.Drawing.Size(70, 22)
         Me.LBY.AutoSize = True
-        Me.LBY.Location = New System.Drawing.Point(186, 58)
+        Me.LBY.Location = New System.Drawing.Point(200, 58)
         Me.LBY.Name = "LBY"
         Me.LBY.Text = "Y"
-        Me.NUMY.Location = New System.Drawing.Point(202, 54)
+        Me.NUMY.Location = New System.Drawing.Point(220, 54)
         Me.NUMY.Maximum = New Decimal(New Integer() {9999, 0, 0, 0})
         Me.NUMY.Name = "NUMY"
         Me.NUMY.Size = New System.Drawing.Size(70, 22)
@@ -97,17 +97,17 @@ Partial Class S_sp9
         'PIC1: the screen and the drum frame
         '
         Me.PIC1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.PIC1.Location = New System.Drawing.Point(324, 18)
+        Me.PIC1.Location = New System.Drawing.Point(334, 18)
         Me.PIC1.Name = "PIC1"
         Me.PIC1.Size = New System.Drawing.Size(320, 180)
         Me.PIC1.TabStop = False
         Me.LBG.AutoSize = True
-        Me.LBG.Location = New System.Drawing.Point(324, 214)
+        Me.LBG.Location = New System.Drawing.Point(334, 214)
         Me.LBG.Name = "LBG"
         '
         'CmdUpd
         '
-        Me.CmdUpd.Location = New System.Drawing.Point(556, 214)
+        Me.CmdUpd.Location = New System.Drawing.Point(566, 214)
         Me.CmdUpd.Name = "CmdUpd"
         Me.CmdUpd.Size = New System.Drawing.Size(88, 25)
         Me.CmdUpd.Text = "登録(&U)"
@@ -115,7 +115,7 @@ Partial Class S_sp9
         '
         'S_sp9
         '
-        Me.ClientSize = New System.Drawing.Size(656, 251)
+        Me.ClientSize = New System.Drawing.Size(666, 251)
         Me.Controls.Add(Me.GB1)
         Me.Controls.Add(Me.GB2)
         Me.Controls.Add(Me.PIC1)

@@ -51,7 +51,7 @@ Public Class S_sp9
     End Sub
 
     ''' <summary>Fills in the fitted size and the centred place when chosen, and redraws the preview.</summary>
-    Private Sub Keisan(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OPS1.CheckedChanged, OPP1.CheckedChanged, NUMS.ValueChanged, NUMX.ValueChanged, NUMY.ValueChanged
+    Private Sub Keisan(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OPS1.CheckedChanged, OPS2.CheckedChanged, OPP1.CheckedChanged, OPP2.CheckedChanged, NUMS.ValueChanged, NUMX.ValueChanged, NUMY.ValueChanged
         NUMS.Enabled = OPS2.Checked
         NUMX.Enabled = OPP2.Checked
         NUMY.Enabled = OPP2.Checked

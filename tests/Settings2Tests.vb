@@ -136,19 +136,27 @@ Public Class Settings2Tests
     End Sub
 
     <Fact>
-    Public Sub DrumSizeRegistersWithTheCentredPlaceItComesTo()
+    Public Sub DrumSizeAndPlaceRegisterAndShowAgain()
         FreshGame()
         Dim f As New S_sp9()
         f.Show()
         Assert.False(f.NUMS.Enabled)
         f.OPS2.Checked = True
         f.NUMS.Value = 200
+        Assert.Equal((GAM_W - 600) \ 2, CInt(f.NUMX.Value))
+        f.OPP2.Checked = True
+        f.NUMY.Value = 20
         Register(f)
-        DrmSizeA = True : DrmSizeValue = 0 : DrmPlaceA = False : DrmPlaceX = 0 : DrmPlaceY = 0
+        DrmSizeA = True : DrmSizeValue = 0 : DrmPlaceA = True : DrmPlaceX = 0 : DrmPlaceY = 0
         KanReadG()
         Assert.False(DrmSizeA)
-        Assert.True(DrmPlaceA)
-        Assert.Equal({200, (GAM_W - 600) \ 2, (GAM_H - 300) \ 2}, {DrmSizeValue, DrmPlaceX, DrmPlaceY})
+        Assert.False(DrmPlaceA)
+        Assert.Equal({200, (GAM_W - 600) \ 2, 20}, {DrmSizeValue, DrmPlaceX, DrmPlaceY})
+        f = New S_sp9()
+        f.Show()
+        Assert.True(f.NUMS.Enabled)
+        Assert.True(f.NUMX.Enabled)
+        f.Close()
     End Sub
 
     <Fact>
