@@ -45,13 +45,13 @@ Partial Class S_sp9
         Me.OPS2.Name = "OPS2"
         Me.OPS2.Text = "指定"
         Me.OPS2.UseVisualStyleBackColor = True
-        Me.NUMS.Location = New System.Drawing.Point(110, 54)
+        Me.NUMS.Location = New System.Drawing.Point(120, 54)
         Me.NUMS.Maximum = New Decimal(New Integer() {9999, 0, 0, 0})
         Me.NUMS.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.NUMS.Name = "NUMS"
         Me.NUMS.Size = New System.Drawing.Size(70, 22)
         Me.LBS.AutoSize = True
-        Me.LBS.Location = New System.Drawing.Point(186, 58)
+        Me.LBS.Location = New System.Drawing.Point(196, 58)
         Me.LBS.Name = "LBS"
         Me.LBS.Text = "ドット (1コマ)"
         '
