@@ -150,7 +150,8 @@ BlockK:
                 ret = MsgBox("強制終了しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, "確認")
                 If ret = MsgBoxResult.Yes Then
                     FcEnd = True
-                    Close()
+                    ' DRM_Start closes the screen once the drums' loops have seen FcEnd: closed here,
+                    ' inside their message loop, Mono never ends the menu's wait for the screen.
                 End If
             End If
         End If
