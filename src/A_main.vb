@@ -230,6 +230,7 @@ Module A_main
 
     ''' <summary>
     ''' Factory management data. 初回登録 is left as it is: the first-run set-up that follows reads it.
+    ''' The drawing log is cleared with the counts it logged, as 新規ゲーム clears it.
     ''' </summary>
     Public Sub KanriDataInit()
         DisPlayMode = 0
@@ -240,6 +241,7 @@ Module A_main
         Drm_suu = 8
         LogFlName = KanriPath("SLTLOG.REC")
         UsrFlName = KanriPath("SLTUSR.REC")
+        LogClr()
     End Sub
 
     ''' <summary>

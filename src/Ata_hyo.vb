@@ -32,7 +32,8 @@ Public Class Ata_hyo
     End Sub
 
     Private Sub LV1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LV1.MouseDown, LB1.MouseDown
-        Close()
+        ' Closed after the list has handled the press: Mono's ListView still reads its items then.
+        BeginInvoke(New MethodInvoker(AddressOf Close))
     End Sub
 
 End Class

@@ -42,7 +42,7 @@ Public Class S_rnd3
     '-------------------------------------------------------
     Private Sub CmdS1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdS1.Click
         Dim DL As New OpenFileDialog()
-        DL.Filter = "画像ﾌｧｲﾙ(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG|すべてのファイル(*.*)|*.*"
+        DL.Filter = "画像ﾌｧｲﾙ(BMP/GIF/JPG/PNG)|*.bmp;*.gif;*.jpg;*.png|すべてのファイル(*.*)|*.*"
         If DL.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Fnm = DL.FileName
             PIC1.Image = New Bitmap(Image.FromFile(Fnm))

@@ -24,8 +24,9 @@ Public Class S_sp9
             GamenHWChek()
             DrmSizeA = SizeA
             FitW = DRM_W
-            ' The preview keeps the screen's aspect ratio: 320 wide gives 180 high for 1920×1080.
-            PIC1.Height = PIC1.Width * GAM_H / GAM_W
+            ' The preview keeps the screen's aspect ratio within 320×180, clear of the label and the
+            ' button below it: 320×180 for 1920×1080, 225×180 for 1280×1024.
+            If GAM_W * PIC1.Height >= GAM_H * PIC1.Width Then PIC1.Height = PIC1.Width * GAM_H / GAM_W Else PIC1.Width = PIC1.Height * GAM_W / GAM_H
             PIC1.BackColor = ColorTranslator.FromWin32(抽選背景色)
             LBG.Text = "画面 " & GAM_W & "×" & GAM_H
             DL_DATA()

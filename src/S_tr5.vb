@@ -43,11 +43,10 @@ Public Class S_tr5
         If ansr <> vbYes Then Exit Sub
 
         ansr = MsgBox("本数/確率データも出荷時設定にしますか？", MsgBoxStyle.YesNo + vbExclamation, "確認")
+        If MsgBox("本当に実行します？", MsgBoxStyle.YesNo + vbInformation, "再確認") <> vbYes Then Return
         If ansr = vbYes Then
             InitPlay = True 'データファイルも初期化する。
         End If
-        ansr = MsgBox("本当に実行します？", MsgBoxStyle.YesNo + vbInformation, "再確認")
-        If ansr <> vbYes Then Return
         初回登録 = True
         ' CtsMode is reset before KanriWrite, so the reset also clears the customization mode.
         CtsMode = 0     'カスタマイズセット解除

@@ -26,7 +26,8 @@ Public Class SltHyo_mlt
     End Sub
 
     Private Sub LV1_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LV1.MouseDown, LB1.MouseDown
-        Close()
+        ' Closed after the list has handled the press: Mono's ListView still reads its items then.
+        BeginInvoke(New MethodInvoker(AddressOf Close))
     End Sub
 
 End Class

@@ -253,7 +253,7 @@ Partial Public Class Sltmain
             ElseIf MkuKey = 3 Then
                 MkuKey = 0
                 SndCnt = 1
-                SltHyo.ShowDialog()
+                Ata_hyo.ShowDialog()
 
             End If
             If RealVoiceAnz() = True Then

@@ -21,7 +21,7 @@ Public Class DrawingTests
     End Sub
 
     <Fact>
-    Public Sub SpaceShowsThePrizeTable()
+    Public Sub SpaceShowsThePrizeTableInEveryStopMode()
         FreshGame()
         Using ans As New MsgAnswer()
             Dim m As New Sltmain()
@@ -29,7 +29,33 @@ Public Class DrawingTests
             Key(m, Keys.Space)
             m.Close()
             Assert.Contains("Ata_hyo|残り抽選数  1000 / 1000", ans.Shown)
+            ' With StopHow 2 (マイク) the key waits for the recording in hand to end.
+            StopHow = 2 : KanSet1()
+            ans.Shown.Clear()
+            m = New Sltmain()
+            m.Show()
+            Key(m, Keys.Space)
+            Assert.True(MsgAnswer.PumpUntil(Function() ans.Shown.Count > 0, 10))
+            m.Close()
+            Assert.Equal({"Ata_hyo|残り抽選数  1000 / 1000"}, ans.Shown)
         End Using
+    End Sub
+
+    ''' <summary>A click on a row of 当選状況 or of a multi-draw's results closes the screen, and
+    ''' nothing else: the click is sent to Mono's rows control as the window system sends it.</summary>
+    <Fact>
+    Public Sub AClickOnARowClosesTheListScreens()
+        FreshGame()
+        MltGoSuu = 1 : AtaMlt(1) = 0
+        For Each f As Form In {New Ata_hyo(), New SltHyo_mlt()}
+            f.Show()
+            Dim lv = DirectCast(f.Controls.Find("LV1", True)(0), ListView)
+            Dim rows = DirectCast(GetType(ListView).GetField("item_control", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(lv), Control)
+            Dim p = rows.PointToClient(lv.PointToScreen(lv.Items(0).Bounds.Location + New Size(5, 5)))
+            Dim m = Message.Create(rows.Handle, &H201, New IntPtr(1), New IntPtr(p.Y << 16 Or p.X))
+            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(rows, {m})
+            Assert.True(MsgAnswer.PumpUntil(Function() f.IsDisposed, 5), f.Name)
+        Next
     End Sub
 
     <Fact>

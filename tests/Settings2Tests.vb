@@ -140,6 +140,8 @@ Public Class Settings2Tests
         FreshGame()
         Dim f As New S_sp9()
         f.Show()
+        ' The preview keeps the screen's shape (1280×1024 here) above the label and the button.
+        Assert.True(f.PIC1.Bottom < f.LBG.Top AndAlso f.PIC1.Bottom < f.CmdUpd.Top)
         Assert.False(f.NUMS.Enabled)
         f.OPS2.Checked = True
         f.NUMS.Value = 200

@@ -32,6 +32,40 @@ Public Class SetupTests
         End Using
     End Sub
 
+    ''' <summary>設定初期化・動作: a reset cancelled at the last question leaves nothing behind; a reset
+    ''' with the counts runs at the next start and clears the drawing log with them.</summary>
+    <Fact>
+    Public Sub FactoryResetWithTheCountsRunsAtTheNextStartOnlyWhenConfirmed()
+        FreshGame()
+        ATASUU(3) = 2 : 残本数 = 998 : RndSetWrite()
+        IO.File.WriteAllText(LogFlName, "x")
+        Using ans As New MsgAnswer(DialogResult.Yes, DialogResult.Yes, DialogResult.No)
+            Dim f As New S_tr5()
+            f.Show()
+            f.CK1.Checked = True
+            f.CmdU.PerformClick()
+            f.Close()
+        End Using
+        Assert.False(InitPlay)
+        Assert.False(初回登録)
+        Using ans As New MsgAnswer()
+            Dim f As New S_tr5()
+            f.Show()
+            f.CK1.Checked = True
+            f.CmdU.PerformClick()
+            Assert.Contains(ans.Shown, Function(s) s.Contains("実行しました！"))
+        End Using
+        Using ans As New MsgAnswer()
+            Dim menu As New Sltmenu()
+            menu.Show()
+            Assert.Contains(ans.Shown, Function(s) s.Contains("抽選データを出荷時設定にします。"))
+            menu.Close()
+        End Using
+        RndSetRead()
+        Assert.Equal("0|1000", ATASUU(3) & "|" & 残本数)
+        Assert.Equal(0L, New IO.FileInfo(LogFlName).Length)
+    End Sub
+
     ''' <summary>
     ''' Every group written by KanSetX reads back through KanReadX: after all values are changed in
     ''' memory, each value is either back to what was written or still the changed one (not in a

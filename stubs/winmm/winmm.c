@@ -12,6 +12,7 @@
 #include <ctype.h>
 #include <time.h>
 #include <unistd.h>
+#include <dirent.h>
 
 enum { STOPPED, PLAYING, PAUSED, RECORDING };
 static const char *modes[] = { "stopped", "playing", "paused", "recording" };
@@ -40,6 +41,20 @@ static long le(const unsigned char *p, int n)
 }
 static void put(unsigned char *p, long v, int n) { while (n--) { *p++ = v & 255; v >>= 8; } }
 static void slashes(char *s) { for (; *s; s++) if (*s == '\\') *s = '/'; }
+/* As on Windows, a file name matches whatever its case: a path that is not there takes the
+ * name of the file in its folder that differs from it only in case. */
+static void fold(char *p)
+{
+    char dir[1024], *b = strrchr(p, '/');
+    DIR *d;
+    struct dirent *e;
+    if (!access(p, F_OK)) return;
+    snprintf(dir, sizeof dir, "%.*s", b ? (int)(b - p) + 1 : 1, b ? p : ".");
+    if (!(d = opendir(dir))) return;
+    b = b ? b + 1 : p;
+    while ((e = readdir(d))) if (is(e->d_name, b)) { strcpy(b, e->d_name); break; }
+    closedir(d);
+}
 
 /* Reads a PCM WAV header, leaves f at the data; returns its bytes or -1. */
 static long wav_head(FILE *f, int *rate, int *ch, int *bits)
@@ -123,6 +138,7 @@ static int do_open(char **t, int n)
     if (find(name)) return 289;
     snprintf(p, sizeof p, "%s", t[1]);
     slashes(p);
+    fold(p);
     if (!nw && access(p, R_OK)) return 275;
     for (a = tab; a < tab + 8 && a->used; a++) ;
     if (a == tab + 8) return 264;
@@ -139,6 +155,7 @@ static int save(Alias *a, char *path)
     FILE *f;
     int ok;
     slashes(path);
+    fold(path);
     if (!(f = fopen(path, "wb"))) return 286;
     memcpy(h, "RIFF", 4); put(h + 4, 36 + a->nrec, 4); memcpy(h + 8, "WAVEfmt ", 8);
     put(h + 16, 16, 4); put(h + 20, 1, 2); put(h + 22, 1, 2);
