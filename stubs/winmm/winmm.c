@@ -3,8 +3,9 @@
  * aliases: file, mode, WAV length in ms, and the rate/channels/bits from "set";
  * play and record end by the clock after their length. "record" takes samples
  * from the WAV named by $WINMM_MIC (silence, 128, without it or past its end);
- * "save" writes them as an 8-bit unsigned mono PCM WAV. If $WINMM_LOG names a
- * file, each command string is appended to it. */
+ * "save" writes them as an 8-bit unsigned mono PCM WAV. File names match
+ * whatever their case, as on Windows. If $WINMM_LOG names a file, each command
+ * string is appended to it. */
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
