@@ -198,8 +198,10 @@ Public Class Sltmenu
                 ' Centers on GAM_W x GAM_H. On a 1920 width, (1920 - 642) / 2 = 639.
                 Me.Left = CInt((GAM_W - Me.Width) / 2)
                 Me.Top = CInt((GAM_H - Me.Height) / 2)
-                ' A Bitmap copy is shown rather than the loaded image itself.
-                PIC1.Image = New Bitmap(Image.FromFile(UpGamFnm))
+                ' A Bitmap copy is shown rather than the loaded image itself, which is released at once.
+                Using img = Image.FromFile(UpGamFnm)
+                    PIC1.Image = New Bitmap(img)
+                End Using
                 ' The text labels are hidden so nothing is drawn over the start image.
                 LB1.Visible = False
                 LB2.Visible = False

@@ -372,7 +372,7 @@ BlockA:
             W_L = FileLen(My.Application.Info.DirectoryPath & "\drmwork.bmp")
             If A_main.DrmUse3 Then
                 ' Dir$ returns the bare file name when the file exists. A missing file only sets
-                ' FcEnd, and loading goes on.
+                ' FcEnd, and loading goes on with drmwork.bmp on every drum (GamenSet_BOX).
                 If Dir$(My.Application.Info.DirectoryPath & "\drmwork2.bmp") <> "drmwork2.bmp" Then
                     ret2 = MsgBox("ドラム中の画像がセットされていません！", MsgBoxStyle.Critical)
                     FcEnd = True
@@ -381,12 +381,12 @@ BlockA:
                     ret2 = MsgBox("ドラム右の画像がセットされていません！", MsgBoxStyle.Critical)
                     FcEnd = True
                 End If
-                ' Each extra drum image must match drmwork.bmp in byte size.
-                If FileLen(My.Application.Info.DirectoryPath & "\drmwork2.bmp") <> W_L Then
+                ' Each extra drum image that is there must match drmwork.bmp in byte size.
+                If Dir$(My.Application.Info.DirectoryPath & "\drmwork2.bmp") = "drmwork2.bmp" AndAlso FileLen(My.Application.Info.DirectoryPath & "\drmwork2.bmp") <> W_L Then
                     ret2 = MsgBox("ドラム中の画像が不正です！", MsgBoxStyle.Critical)
                     FcEnd = True
                 End If
-                If FileLen(My.Application.Info.DirectoryPath & "\drmwork3.bmp") <> W_L Then
+                If Dir$(My.Application.Info.DirectoryPath & "\drmwork3.bmp") = "drmwork3.bmp" AndAlso FileLen(My.Application.Info.DirectoryPath & "\drmwork3.bmp") <> W_L Then
                     ret2 = MsgBox("ドラム右の画像が不正です！", MsgBoxStyle.Critical)
                     FcEnd = True
                 End If
@@ -638,7 +638,9 @@ BlockA:
         End If
         If A_main.BackGamUse Then
             Me.BackgroundImageLayout = ImageLayout.Stretch     ' Stretch
-            Me.BackgroundImage = New Bitmap(Bitmap.FromFile(A_main.BackGamFNM))
+            Using img = Bitmap.FromFile(A_main.BackGamFNM)
+                Me.BackgroundImage = New Bitmap(img)
+            End Using
         End If
 
         If A_main.BackMiHyo = True Then

@@ -24,23 +24,33 @@ Partial Public Class Sltmain
         Next
 
         'ドラム画像のロード
-        If DrmUse3 = True Then
+        ' Each drum gets a copy of the decoded picture, which needs no open stream. When the load
+        ' found the other drums' images missing or wrong (FcEnd), all three show drmwork.bmp.
+        If DrmUse3 = True And FcEnd = False Then
             rp = New FileStream(My.Application.Info.DirectoryPath & "\" & "drmwork.bmp", FileMode.Open)
-            DRMG(0).Image = System.Drawing.Image.FromStream(rp)
+            Using img = System.Drawing.Image.FromStream(rp)
+                DRMG(0).Image = New Bitmap(img)
+            End Using
             rp.Close()
 
             rp2 = New FileStream(My.Application.Info.DirectoryPath & "\" & "drmwork2.bmp", FileMode.Open)
-            DRMG(1).Image = System.Drawing.Image.FromStream(rp2)
+            Using img = System.Drawing.Image.FromStream(rp2)
+                DRMG(1).Image = New Bitmap(img)
+            End Using
             rp2.Close()
 
             rp3 = New FileStream(My.Application.Info.DirectoryPath & "\" & "drmwork3.bmp", FileMode.Open)
-            DRMG(2).Image = System.Drawing.Image.FromStream(rp3)
+            Using img = System.Drawing.Image.FromStream(rp3)
+                DRMG(2).Image = New Bitmap(img)
+            End Using
             rp3.Close()
         Else
             rp4 = New FileStream(My.Application.Info.DirectoryPath & "\" & "drmwork.bmp", FileMode.Open)
-            DRMG(0).Image = System.Drawing.Image.FromStream(rp4)
-            DRMG(1).Image = System.Drawing.Image.FromStream(rp4)
-            DRMG(2).Image = System.Drawing.Image.FromStream(rp4)
+            Using img = System.Drawing.Image.FromStream(rp4)
+                DRMG(0).Image = New Bitmap(img)
+                DRMG(1).Image = New Bitmap(img)
+                DRMG(2).Image = New Bitmap(img)
+            End Using
             rp4.Close()
         End If
 

@@ -781,6 +781,7 @@ TOP_START:
 
                 Case 30
                     If NTop3 = Vdat(XSD) Then
+                        NTopAdd3 = 0
                         DrmActLevel = 31
                     End If
 

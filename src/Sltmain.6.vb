@@ -280,9 +280,10 @@ Dim AT As Long
     KakDft4 = 1 - APP5
     KakDft5 = 1 - APP6
 
-    ' This is an exact comparison. Only when no "-" share is left are all special sets turned off
-    ' and copied from KAK_P1.
-    If KAK_OUT3 = 0 Then
+    ' Only when no "-" share is left are all special sets turned off and copied from KAK_P1. A
+    ' share left is at least one draw in 残本数, so less than half of that is the rounding of the
+    ' Single sum.
+    If KAK_OUT3 < 0.5 / 残本数 Then
         KakDft1 = 0
         KaKuse1 = False
         KakDft2 = 0

@@ -40,7 +40,7 @@ Partial Public Class Sltmain
                 ' BotNow keeps the shown text. MouseDown compares it with ストップ文字, so the mode
                 ' texts must differ.
                 BotNow = ストップ文字
-                Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\stop2.ico")
+                Me.Cursor = StopCur
 
             Case "加速"
                 If BackBtHyo = True Then
@@ -60,14 +60,14 @@ Partial Public Class Sltmain
                 WakuPaintStart()
                 BotNow = スタート文字
                 If OutReady = False And OutOpx = True And OutStartSyu = 1 Then
-                    Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\wait2.ico")
+                    Me.Cursor = WaitCur
                 Else
-                    Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\go2.ico")
+                    Me.Cursor = GoCur
                 End If
                 If StartLockReady = False And StartLock >= 1 Then
-                    Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\wait2.ico")
-                Else
-                    Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\go2.ico")
+                    Me.Cursor = WaitCur
+                ElseIf StartLock >= 1 Then
+                    Me.Cursor = GoCur
                     '押されてたらマイクMONIを起ち上げる
                 End If
                 ' With StopHow 2, the start screen arms SndTmr so a voice can start the reels.
@@ -346,6 +346,7 @@ Partial Public Class Sltmain
         ' A file of 44 bytes or less holds a header and no samples. FcEnd then makes SndTmr_Tick
         ' report a dead microphone and close the form.
         If FS.Length <= 44 Then
+            FS.Close()
             RealVoiceAnz = False
             FcEnd = True
             Exit Function '///////////////////////////////////
@@ -365,16 +366,15 @@ Partial Public Class Sltmain
         ' = 12.
         VeLost = Int(128 * SndCutLV / 100) 'ノイズカット
 
-        If DDN < 6445 Then
-            DDMAX = DDN
+        If DDN <= 6445 Then
+            DDMAX = DDN - 1
         Else
             DDMAX = 6445
         End If
         Dim DD1 As Integer  '差額確認用
-        ' Fixed range: bytes 46 to 6445 are read as 6400 unsigned 8-bit samples centred on 128,
-        ' whatever DDMAX holds. The file must hold at least 6446 bytes and DDV at least 6401
-        ' entries.
-        For X = 46 To 6445
+        ' Bytes 46 to DDMAX are read as unsigned 8-bit samples centred on 128: 6400 of them from a
+        ' file of 6446 bytes or more, fewer from a shorter recording.
+        For X = 46 To DDMAX
             DDV(X - 45) = DDF(X)
             DD1 = Math.Abs(DDF(X) - 128)
             If DD1 > VeLost Then
@@ -701,6 +701,7 @@ splsm:
 
         Catch ex As Exception
 
+            FileClose(FLHND)
             RTNCD = MsgBox("外部データの読み込みエラー", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "エラー")
             OutTmr.Enabled = False
             Err.Clear()
@@ -755,6 +756,7 @@ splsm:
 
         Catch ex As Exception
 
+            FileClose(FLHND)
             RTNCD = MsgBox("外部データの書き込みエラー", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "エラー")
         End Try
         Exit Sub

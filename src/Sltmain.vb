@@ -13,6 +13,7 @@ Partial Public Class Sltmain
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
+            If disposing Then GoCur.Dispose() : WaitCur.Dispose() : StopCur.Dispose()
         Finally
             ' Finally makes the base dispose run even if disposing the components throws.
             MyBase.Dispose(disposing)
@@ -284,6 +285,10 @@ Partial Public Class Sltmain
     Private DD5(640) As Long
     Private DDMAX As Integer
     Private WaveFLnam As String = My.Application.Info.DirectoryPath + "\MK1.WAV"
+    ' The cursors that BOTHYO shows on each turn, loaded once and released in Dispose.
+    Private GoCur As New Cursor(My.Application.Info.DirectoryPath & "\go2.ico")
+    Private WaitCur As New Cursor(My.Application.Info.DirectoryPath & "\wait2.ico")
+    Private StopCur As New Cursor(My.Application.Info.DirectoryPath & "\stop2.ico")
 
     Private DRMACT As Boolean
     Private DRMSTR As Long

@@ -196,6 +196,11 @@ Public Class DrawingTests
             Environment.SetEnvironmentVariable("WINMM_MIC", Nothing)
             m.Close()
         End Using
+        ' A recording shorter than the analysed part is analysed as far as it goes.
+        IO.File.WriteAllBytes(IO.Path.Combine(TestFolder.Dir, "MK1.WAV"), Wav(100).Take(2044).ToArray())
+        Using m As New Sltmain()
+            Assert.True(CBool(Invoke(m, "RealVoiceAnz")))
+        End Using
     End Sub
 
     <Fact>
@@ -287,6 +292,17 @@ Public Class DrawingTests
         End Using
         Dim r = LogRecords().Single()
         Assert.Equal("99|R|2 ", r.DR2 & "|" & r.DR7 & "|" & r.DR8)
+        ' The reach that throws the right drum past the symbol (pattern 21) rests it on a symbol.
+        特殊リーチ = 100 : SpKakuRL(6) = 100 : KanSetA()
+        Array.Clear(KAK_P1, 0, 16) : RndSetWrite()
+        Using ans As New MsgAnswer()
+            Dim m As New Sltmain()
+            m.Show()
+            Key(m, Keys.Return)
+            Assert.Equal("21", LogRecords()(1).DR8.Trim())
+            Assert.Equal(CLng(Field(m, "Vdat")(CInt(Field(m, "SD3")))), CLng(m.Drmg2.Top))
+            m.Close()
+        End Using
     End Sub
 
     ''' <summary>An 8-bit mono WAV of one second at 8000 Hz, a square wave of the given amplitude.</summary>
