@@ -462,6 +462,9 @@ Public Class S_rnd5
         g.DrawRectangle(Pen, 57, 78, 159, 70)
         g.DrawLine(Pen, 110, 78, 110, 148)
         g.DrawLine(Pen, 163, 78, 163, 148)
+        Pen.Dispose()
+        sb.Dispose()
+        g.Dispose()
 
     End Sub
     Private Sub PIC1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PIC1.Paint
@@ -557,7 +560,7 @@ Public Class S_rnd5
         Else
             LB1.Left = (PIC1.Width - LB1.Width) / 2
 
-            LB1.Top = PIC1.Top + (PIC1.Height / 24)
+            LB1.Top = PIC1.Height / 24
 
         End If
 
@@ -672,6 +675,7 @@ Public Class S_rnd5
         TXT5.Text = 停止文字
 
         W = LBM1.Font.Size
+        LBM1.Font = New Font(SBFONT, W, LBM1.Font.Style)
         If SBBOLD = True Then
             LBM1.Font = New Font(SBFONT, W, LBM1.Font.Style Or FontStyle.Bold)
         End If
@@ -721,6 +725,7 @@ L0:
         e.Graphics.DrawRectangle(PEN, 57, 78, 159, 70)
         e.Graphics.DrawLine(PEN, 110, 78, 110, 148)
         e.Graphics.DrawLine(PEN, 163, 78, 163, 148)
+        PEN.Dispose()
 
     End Sub
 

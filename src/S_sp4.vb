@@ -53,7 +53,7 @@ Public Class S_sp4
         PIC2.Height = PIC2.Width * GAM_H / GAM_W
         ' Puts LB9 one twelfth of the preview height above its bottom edge, 15 px for a height of
         ' 180.
-        LB9.Top = PIC1.Top + PIC1.Height - PIC1.Height / 12
+        LB9.Top = PIC1.Height - PIC1.Height / 12
 
         LB7.Font = New System.Drawing.Font(見出FONT, 11, FontStyle.Regular)
         ' Each flag rebuilds the font from the current style, so setting both flags gives Bold Or
@@ -91,7 +91,7 @@ Public Class S_sp4
 
         Else
             LB7.Left = (PIC1.Width - LB7.Width) / 2
-            LB7.Top = PIC1.Top + PIC1.Height / 24
+            LB7.Top = PIC1.Height / 24
             LB7.Height = PIC1.Height / 7
             LB8.Visible = False
 
@@ -194,14 +194,20 @@ Public Class S_sp4
                     OPZ5.Checked = True
             End Select
 
-            ' If a file is missing or unreadable, an exception is raised here and the rest is
-            ' skipped, including the menu image settings.
+            ' A missing or unreadable background image is reported, and the menu image settings
+            ' still load.
             TXT1.Text = BackGamFNM
             If BackGamUse Then
                 ' Checking OP1 fires OP1_CheckedChanged, which loads the image again and fills LL1
                 ' through PICT_CAL1.
                 OP1.Checked = True
-                PIC1.Image = New Bitmap(Image.FromFile(BackGamFNM))
+                Try
+                    Dim FIOCH As Image = Image.FromFile(BackGamFNM)
+                    PIC1.Image = New Bitmap(FIOCH)
+                    FIOCH.Dispose()
+                Catch ex As Exception
+                    MsgBox(ex.Message, vbExclamation, "LOAD ERR")
+                End Try
             Else
                 OP2.Checked = True
                 Picdraw1()
@@ -293,7 +299,7 @@ Public Class S_sp4
     Private Sub OPZ1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OPZ1.CheckedChanged
         ' Showing the stop caption is refused while the stop button is unused. Checking OPZ2 fires
         ' its handler, which clears BackBtHyo.
-        If ストップ使用 = False Then
+        If ストップ使用 = False And OPZ1.Checked Then
             MsgBox("ストップボタンを使用するにしないと利用できません！")
             OPZ1.Checked = False
             OPZ2.Checked = True
@@ -333,7 +339,9 @@ Public Class S_sp4
         On Error Resume Next
         If OP1.Checked Then
             BackGamUse = True
-            PIC1.Image = New Bitmap(Image.FromFile(BackGamFNM))
+            Dim FIOCH As Image = Image.FromFile(BackGamFNM)
+            PIC1.Image = New Bitmap(FIOCH)
+            FIOCH.Dispose()
             PICT_CAL1()
         End If
     End Sub
@@ -352,8 +360,8 @@ Public Class S_sp4
         Dim ofd As OpenFileDialog = New OpenFileDialog()
 
         With ofd
-            ' This receives the full file path, not just its folder.
-            .InitialDirectory = BackGamFNM
+            ' The dialog opens in the folder of the image set last.
+            If BackGamFNM <> "" Then .InitialDirectory = IO.Path.GetDirectoryName(BackGamFNM)
             .Filter = "画像ﾌｧｲﾙ(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG|すべてのファイル(*.*)|*.*"
             .FilterIndex = 1
             .RestoreDirectory = True
@@ -362,7 +370,10 @@ Public Class S_sp4
         If ofd.ShowDialog() = DialogResult.OK Then
             BackGamFNM = ofd.FileName
             TXT1.Text = BackGamFNM
-            PIC1.Image = New Bitmap(Image.FromFile(BackGamFNM))
+            Dim FIOCH As Image = Image.FromFile(BackGamFNM)
+            If PIC1.Image IsNot Nothing Then PIC1.Image.Dispose()
+            PIC1.Image = New Bitmap(FIOCH)
+            FIOCH.Dispose()
             PICT_CAL1()
         End If
     End Sub
@@ -560,6 +571,7 @@ MsgEss:
 
 
         p.Dispose()
+        g.Dispose()
     End Sub
 
     Private Sub CmdS1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdS1.Click
@@ -575,7 +587,10 @@ MsgEss:
         If ofd.ShowDialog() = DialogResult.OK Then
             UpGamFnm = ofd.FileName
             TXT2.Text = UpGamFnm
-            PIC2.Image = New Bitmap(Image.FromFile(UpGamFnm))
+            Dim FIOCH As Image = Image.FromFile(UpGamFnm)
+            If PIC2.Image IsNot Nothing Then PIC2.Image.Dispose()
+            PIC2.Image = New Bitmap(FIOCH)
+            FIOCH.Dispose()
             PICT_CAL2()
         End If
     End Sub

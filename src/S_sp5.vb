@@ -86,8 +86,14 @@ Public Class S_sp5
     Private Sub DL_DATA()
         If A_main.TkGamUse = True Then
             OP1.Checked = True
-            PIC1.Image = New Bitmap(System.Drawing.Image.FromFile(A_main.TkGamFnm))
-            Call PICT_CAL1()
+            Try
+                Dim BMP0 As Image = System.Drawing.Image.FromFile(A_main.TkGamFnm)
+                PIC1.Image = New Bitmap(BMP0)
+                BMP0.Dispose()
+                Call PICT_CAL1()
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "LOAD ERR")
+            End Try
 
         Else
             OP2.Checked = True
@@ -168,7 +174,7 @@ ERR1:
     Private Sub CmdS2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdS2.Click
         Dim DL As New OpenFileDialog()
         With DL
-            .InitialDirectory = A_main.WaitSndFnm
+            If A_main.WaitSndFnm <> "" Then .InitialDirectory = IO.Path.GetDirectoryName(A_main.WaitSndFnm)
             .Filter = "ｻｳﾝﾄﾞﾌｧｲﾙ(MIDI/MP3)|*.mid;*.MP3|すべてのﾌｧｲﾙ(*.*)|*.*"
             .FilterIndex = 1
             .RestoreDirectory = True
@@ -187,14 +193,17 @@ ERR1:
     Private Sub CmdS1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdS1.Click
         Dim DL As New OpenFileDialog()
         With DL
-            .InitialDirectory = A_main.TkGamFnm
+            If A_main.TkGamFnm <> "" Then .InitialDirectory = IO.Path.GetDirectoryName(A_main.TkGamFnm)
             .Filter = "画像ﾌｧｲﾙ(BMP/GIF/JPG/PNG)|*.BMP;*.GIF;*.JPG;*.PNG|すべてのファイル(*.*)|*.*"
             .FilterIndex = 1
             .RestoreDirectory = True
             If DL.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 A_main.TkGamFnm = DL.FileName
                 TXT1.Text = A_main.TkGamFnm
-                PIC1.Image = New Bitmap(System.Drawing.Image.FromFile(A_main.TkGamFnm))
+                Dim BMP0 As Image = System.Drawing.Image.FromFile(A_main.TkGamFnm)
+                If PIC1.Image IsNot Nothing Then PIC1.Image.Dispose()
+                PIC1.Image = New Bitmap(BMP0)
+                BMP0.Dispose()
                 Call PICT_CAL1()
             End If
         End With

@@ -97,7 +97,7 @@ Public Class S_sp8
     ''' Copies the edited box into its slot, 10 * LItch + ItNo, so page 1 box 3 lands in slot 13.
     ''' NUM1 is then set to the first slot from 1 to 49 whose text is blank. Example: if slots 1 and
     ''' 2 hold text and slot 3 is blank, NUM1 becomes 3. Slot 0 is never tested. If all 49 slots
-    ''' hold text, NUM1 keeps its value.
+    ''' hold text, NUM1 keeps its value; past 10 it takes its top, 10.
     ''' </summary>
     Private Sub Txtx_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
         '
@@ -110,9 +110,8 @@ Public Class S_sp8
         '
         For S = 1 To 49
             If Trim(MltNiTxt(S)) = "" Then
-                ' NUM1 accepts only 1 to 10, and NumericUpDown throws when Value is set outside
-                ' that range.
-                NUM1.Value = S
+                ' NUM1 accepts only 1 to 10, so a first blank slot past 10 gives 10.
+                NUM1.Value = Math.Min(S, NUM1.Maximum)
                 Exit For
             End If
         Next S
@@ -230,7 +229,7 @@ Public Class S_sp8
         For S = 0 To 9
             ' UP_DATA runs under On Error Resume Next, so any failing line here is skipped
             ' silently and the remaining settings are still read.
-            MltNiTxt(10 * LItch + S) = Txtx(10 * LItch + S).Text
+            MltNiTxt(10 * LItch + S) = Txtx(S).Text
         Next S
         MltMax = NUM1.Value
         ' Multi-draw needs a stock maximum of at least 2. Otherwise it is switched off with a
@@ -328,13 +327,13 @@ Public Class S_sp8
         '
         LB8.ForeColor = System.Drawing.ColorTranslator.FromWin32(MltStart文字色)
         LB8.BackColor = System.Drawing.ColorTranslator.FromWin32(MltStart背景色)
-        If 本数BOLD = True Then
+        If MltStartBOLD = True Then
             LB8.Font = New System.Drawing.Font(MltStartFONT, 9, LB8.Font.Style Or System.Drawing.FontStyle.Bold)
         End If
         ' The italic font is built from the style already in place, so when both flags are set the
         ' label ends up bold and italic. The size is always rebuilt as 9 here and 48 for LB1 and
         ' LB2.
-        If 本数ITALIC = True Then
+        If MltStartITALIC = True Then
             LB8.Font = New System.Drawing.Font(MltStartFONT, 9, LB8.Font.Style Or System.Drawing.FontStyle.Italic)
         End If
         '
@@ -453,15 +452,18 @@ Public Class S_sp8
         AX = PIC1.Height / 4
         AX2 = 3 * PIC1.Width / 5
 
-        e.Graphics.DrawRectangle(myPen, 40, AX, 240, 2 * AX)
-        e.Graphics.DrawLine(myPen, 120, AX, 120, 3 * AX)
-        e.Graphics.DrawLine(myPen, 200, AX, 200, 3 * AX)
         '
         aa = Me.CreateGraphics
         '
         ii = New System.Drawing.SolidBrush(System.Drawing.ColorTranslator.FromWin32(抽選背景色))
         e.Graphics.FillRectangle(ii, 0, 0, PIC1.Width, PIC1.Height)
+        e.Graphics.DrawRectangle(myPen, 40, AX, 240, 2 * AX)
+        e.Graphics.DrawLine(myPen, 120, AX, 120, 3 * AX)
+        e.Graphics.DrawLine(myPen, 200, AX, 200, 3 * AX)
         '
+        aa.Dispose()
+        ii.Dispose()
+        myPen.Dispose()
 
     End Sub
     Private Sub Cmd11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd11.Click
@@ -511,8 +513,8 @@ Public Class S_sp8
             ' the face, style and colour. Gamen_Set rebuilds this font at a fixed size anyway.
             .MinSize = XX
             .MaxSize = XX
-            .Font = LB1.Font
-            .Color = LB1.ForeColor
+            .Font = LB8.Font
+            .Color = LB8.ForeColor
             If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                 LB8.ForeColor = .Color
                 LB8.Font = .Font

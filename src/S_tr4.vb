@@ -61,6 +61,7 @@ Public Class S_tr4
                 OutFlName = Txt1.Text
             End If
         End With
+        ofdTxt.Dispose()
     End Sub
 
     Private Sub CmdUpd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdUpd.Click
@@ -141,6 +142,7 @@ ErrFinish:
         Catch ex As Exception
             lngItiDate = MsgBox("外部データの書き込みエラー", vbExclamation, "エラー")
         End Try
+        FileClose(iEDFN)
     End Sub
 
     Private Sub CmdS1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdS1.Click

@@ -30,6 +30,7 @@ Public Class S_tr7
         msgboxresult = MsgBox("設定を解除しますか？", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "設定解除")
         If msgboxresult = vbYes Then
             ' Only the mode is turned off; the entries and title stay stored.
+            Call KanReadC()
             CzMode = False
             Call KanSetC()
             msgboxresult = MsgBox("システムのカスタマイズ設定を解除しました！" + vbCrLf + "次回の起動から有効になります。", MsgBoxStyle.Information, "確認")

@@ -79,6 +79,20 @@ Public Class Settings1Tests
         Assert.Equal("1|2|1|False|7", StopHow & "|" & RollSyu & "|" & StartLock & "|" & LogUse & "|" & 停止時間)
     End Sub
 
+    ''' <summary>画面 without the stop button: the title sits at the top of the draw-screen preview,
+    ''' and the five status labels take the stored face alike.</summary>
+    <Fact>
+    Public Sub ScreenPreviewPlacesTheTitleAndStylesTheStatusLabelsAlike()
+        FreshGame()
+        ストップ使用 = False
+        SBFONT = "IPAGothic" : SBBOLD = False : KanSet2()
+        Dim f As New S_rnd5()
+        f.Show()
+        Assert.InRange(f.LB1.Top, 0, f.PIC1.Height \ 16)
+        Assert.Equal("IPAGothic|IPAGothic", f.LBM1.Font.Name & "|" & f.LBM2.Font.Name)
+        f.Close()
+    End Sub
+
     ''' <summary>The test plays through the sound device; the registered sounds play in the drawing.</summary>
     <Fact>
     Public Sub SoundScreenTestsAndTheDrawingPlaysTheRegisteredSounds()

@@ -95,6 +95,18 @@ Public Class Settings2Tests
         Assert.Equal({"", "/snd/win.wav", "/snd/top.wav"}, {SndFnm(3), SndFnm(4), SndFnm(5)})
     End Sub
 
+    ''' <summary>背景他: the key hint shows inside the draw-screen preview.</summary>
+    <Fact>
+    Public Sub BackgroundPreviewShowsTheKeyHintInside()
+        FreshGame()
+        BackBtHyo = False : KanSet7()
+        Dim f As New S_sp4()
+        f.Show()
+        Assert.True(f.LB9.Visible)
+        Assert.InRange(f.LB9.Bottom, f.PIC1.ClientSize.Height \ 2, f.PIC1.ClientSize.Height)
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub EffectsRegisterTheFrameAndTheResultScreens()
         FreshGame()
@@ -133,6 +145,26 @@ Public Class Settings2Tests
         f.Show()
         f.NUMR4.Value = 30
         Refused(f, "模様の配分は合計100%までにしてください。")
+    End Sub
+
+    ''' <summary>複数抽選: the preview shows the drum frame; eleven stored texts set the stock MAX to
+    ''' its top, 10.</summary>
+    <Fact>
+    Public Sub MultiDrawPreviewShowsTheFrameAndTextsSetTheStockMax()
+        FreshGame()
+        MltStartSet = 3
+        For i = 0 To 10 : MltNiTxt(i) = "T" & i : Next
+        KanSetD()
+        Dim f As New S_sp8()
+        f.Show()
+        f.NUM1.Value = 3
+        f.ValidateChildren()
+        Assert.Equal(10D, f.NUM1.Value)
+        Using b As New Bitmap(f.PIC1.Width, f.PIC1.Height)
+            f.PIC1.DrawToBitmap(b, New Rectangle(0, 0, b.Width, b.Height))
+            Assert.Equal(ColorTranslator.FromWin32(ドラム枠色).ToArgb(), b.GetPixel(40, b.Height \ 2).ToArgb())
+        End Using
+        f.Close()
     End Sub
 
     <Fact>

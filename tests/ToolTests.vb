@@ -38,6 +38,24 @@ Public Class ToolTests
         Assert.Equal(file, IO.File.ReadAllBytes(IO.Path.Combine(TestFolder.Dir, "KAKURND1.REC")))
     End Sub
 
+    ''' <summary>スケジュール: registering resets the status record and leaves the work file free for the
+    ''' program that fills it.</summary>
+    <Fact>
+    Public Sub ScheduleRegistrationResetsTheStatusRecordAndClosesTheFile()
+        FreshGame()
+        Using ans As New MsgAnswer()
+            Dim f As New S_tr4()
+            f.Show()
+            f.CmdUpd.PerformClick()
+            Assert.Contains(ans.Shown, Function(s) s.StartsWith("登録|登録しました！"))
+        End Using
+        Dim rec As New OTDATA
+        FileOpen(8, OutFlName, OpenMode.Random, OpenAccess.Read, , Len(rec))
+        FileGet(8, rec, 1)
+        FileClose(8)
+        Assert.Equal("0|00/00/00", rec.DOR1 & "|" & rec.DOR6)
+    End Sub
+
     <Fact>
     Public Sub CustomisationIsSavedWithThePasswordTypedTwice()
         FreshGame()
