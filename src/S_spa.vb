@@ -1,7 +1,8 @@
 ''' <summary>
 ''' ドラムスピード (group B): 最高速度1 to 3 per drum (the drawing's top step is 10 × cell / 最高速度,
-''' so a larger value spins slower, and 0 is refused), 回転間隔1 and 回転間隔3 (ms waited per tick,
-''' spinning and in a reach) and 動作間隔 (ticks between the drums' starts).
+''' so a larger value spins slower; from 11 up, as the drawing starts to slow a drum only between one
+''' and two cells from its stop, and a step of a cell or more can pass that), 回転間隔1 and 回転間隔3
+''' (ms waited per tick, spinning and in a reach) and 動作間隔 (ticks between the drums' starts).
 ''' </summary>
 Public Class S_spa
 

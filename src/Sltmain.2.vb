@@ -636,7 +636,9 @@ BlockA:
         Else
             LB2.Visible = False
         End If
-        If A_main.BackGamUse Then
+        ' A background image file that is not there is left out, as the 背景他 preview leaves it
+        ' out: its error would end the load before the drums are set up, and no draw could stop.
+        If A_main.BackGamUse AndAlso IO.File.Exists(A_main.BackGamFNM) Then
             Me.BackgroundImageLayout = ImageLayout.Stretch     ' Stretch
             Using img = Bitmap.FromFile(A_main.BackGamFNM)
                 Me.BackgroundImage = New Bitmap(img)

@@ -223,10 +223,11 @@ Partial Public Class Sltmain
             開始 = timeGetTime()
             DRMACT = True
 
-            ' If drum 1 already holds Drm_suu, the draw falls back to a normal stop. Otherwise the
-            ' old symbols are kept in PreSD and all three are forced to Drm_suu.
+            ' If drum 1 already holds Drm_suu, or Drm_suu gets no reach (ReachCut), the draw falls
+            ' back to a normal stop. Otherwise the old symbols are kept in PreSD and all three are
+            ' forced to Drm_suu, and the reach (DRM_RCHSTP7) puts them back.
             If StopPT = 15 Then
-                If SD1 = Drm_suu Then
+                If SD1 = Drm_suu Or Drm_suu >= ReachCut Then
                     StopPT = 1 '同一停止
                 Else
                     PreSD1 = SD1
@@ -256,6 +257,8 @@ Partial Public Class Sltmain
                     SD1 = NextSD
                     SD2 = NextSD
                 End If
+                ' Only a reach (DRM_RCHSTP8) puts the symbols back, so without one it is a normal stop.
+                If NextSD >= ReachCut Then SD1 = PreSD1 : SD2 = PreSD2 : StopPT = 1
             End If
 
 

@@ -305,6 +305,41 @@ Public Class DrawingTests
         End Using
     End Sub
 
+    ''' <summary>The special reaches 15 and 16 of a win show and log the prize won, also when the
+    ''' symbol they start from gets no reach (ReachCut 5 of 8 symbols).</summary>
+    <Fact>
+    Public Sub SpecialReachWinShowsThePrizeWon()
+        For Each last In {104, -1}
+            FreshGame()
+            ReachCut = 5 : 特殊リーチ = 100 : リーチ確率 = 100
+            SpKakuRL(0) = -1 : SpKakuRL(1) = -1 : SpKakuRL(2) = -1 : SpKakuRL(3) = -1 : SpKakuRL(4) = last : KanSetA()
+            Array.Clear(KAK_P1, 0, 16) : KAK_P1(0) = 1 : RndSetWrite()
+            Using ans As New MsgAnswer()
+                Dim m As New Sltmain()
+                m.Show()
+                Key(m, Keys.Return)
+                m.Close()
+                Assert.Contains("SltHyo|" & AtaName(0), ans.Shown)
+            End Using
+            Assert.Equal("1 ", LogRecords().Single().DR2)
+        Next
+    End Sub
+
+    ''' <summary>A background image file that is gone is left out, and the draw still stops.</summary>
+    <Fact>
+    Public Sub MissingBackgroundImageIsLeftOutAndTheDrawStops()
+        FreshGame()
+        BackGamUse = True : BackGamFNM = IO.Path.Combine(TestFolder.Dir, "gone.png") : KanSet7()
+        Using ans As New MsgAnswer()
+            Dim m As New Sltmain()
+            m.Show()
+            Assert.Empty(ans.Shown)
+            Key(m, Keys.Return)
+            m.Close()
+            Assert.Single(ans.Shown, Function(s) s.StartsWith("SltHyo|"))
+        End Using
+    End Sub
+
     ''' <summary>An 8-bit mono WAV of one second at 8000 Hz, a square wave of the given amplitude.</summary>
     Private Shared Function Wav(amplitude As Integer) As Byte()
         Dim data = Enumerable.Range(0, 8000).Select(Function(i) CByte(128 + If(i Mod 20 < 10, amplitude, -amplitude))).ToArray()

@@ -204,14 +204,14 @@ Public Class Settings2Tests
     End Sub
 
     <Fact>
-    Public Sub DrumSpeedRegistersAndRefusesATopSpeedOf0()
+    Public Sub DrumSpeedRegistersAndRefusesATopStepOfACell()
         FreshGame()
         Dim f As New S_spa()
         f.Show()
-        f.NUM1.Value = 5 : f.NUM2.Text = "0" : f.NUMK1.Value = 3 : f.NUMK3.Value = 15 : f.NUMD.Value = 2
+        f.NUM1.Value = 15 : f.NUM2.Text = "10" : f.NUMK1.Value = 3 : f.NUMK3.Value = 15 : f.NUMD.Value = 2
         Register(f)
         最高速度1 = 0 : 最高速度2 = 0 : 回転間隔1 = 0 : 回転間隔3 = 0 : 動作間隔 = 0
         KanReadB()
-        Assert.Equal({5, 1, 3, 15, 2}, {最高速度1, 最高速度2, 回転間隔1, 回転間隔3, 動作間隔})
+        Assert.Equal({15, 11, 3, 15, 2}, {最高速度1, 最高速度2, 回転間隔1, 回転間隔3, 動作間隔})
     End Sub
 End Class
