@@ -301,6 +301,7 @@ Public Class S_rnd5
                 LB1.Font = .Font
                 LB1.ForeColor = .Color
                 見出FONT = .Font.Name
+                見出文字色 = ColorTranslator.ToOle(.Color)
                 見出BOLD = .Font.Bold
                 見出ITALIC = .Font.Italic
             End If
@@ -321,6 +322,7 @@ Public Class S_rnd5
                 LB2.ForeColor = .Color
                 LB2.Font = .Font
                 アタリFONT = .Font.Name
+                アタリ文字色 = ColorTranslator.ToOle(.Color)
                 アタリBOLD = .Font.Bold
                 アタリITALIC = .Font.Italic
             End If
@@ -341,6 +343,7 @@ Public Class S_rnd5
                 LB3.ForeColor = .Color
                 LB3.Font = .Font
                 ハズレFONT = .Font.Name
+                ハズレ文字色 = ColorTranslator.ToOle(.Color)
                 ハズレBOLD = .Font.Bold
                 ハズレITALIC = .Font.Italic
             End If
@@ -368,6 +371,7 @@ Public Class S_rnd5
                 LB48.ForeColor = .Color
                 LB41.Font = .Font
                 本数FONT = .Font.Name
+                本数文字色 = ColorTranslator.ToOle(.Color)
                 本数BOLD = .Font.Bold
                 本数ITALIC = .Font.Italic
                 ' The remaining rows are rebuilt from LB41's new style at the old size, so every

@@ -519,6 +519,7 @@ Public Class S_sp8
                 LB8.ForeColor = .Color
                 LB8.Font = .Font
                 MltStartFONT = .Font.Name
+                MltStart文字色 = System.Drawing.ColorTranslator.ToOle(.Color)
                 MltStartBOLD = .Font.Bold
                 MltStartITALIC = .Font.Italic
             End If
@@ -573,6 +574,7 @@ Public Class S_sp8
                 LB5.ForeColor = .Color
                 LB5.Font = .Font
                 MltHyoAtaFONT = .Font.Name
+                MltHyoAta文字色 = System.Drawing.ColorTranslator.ToOle(.Color)
                 MltHyoAtaBOLD = .Font.Bold
                 MltHyoAtaITALIC = .Font.Italic
             End If
@@ -628,6 +630,7 @@ Public Class S_sp8
                 LB6.ForeColor = .Color
                 LB6.Font = .Font
                 MltHyoFleFONT = .Font.Name
+                MltHyoFle文字色 = System.Drawing.ColorTranslator.ToOle(.Color)
                 MltHyoFleBOLD = .Font.Bold
                 MltHyoFleITALIC = .Font.Italic
             End If

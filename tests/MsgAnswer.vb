@@ -13,6 +13,8 @@ Friend NotInheritable Class MsgAnswer
     Public ReadOnly Shown As New List(Of String)
     Public ReadOnly Answers As New Queue(Of DialogResult)
     Public CloseScreens As Boolean = True
+    ''' <summary>A font dialog takes the colour at this place in its list and is closed with OK.</summary>
+    Public FontColour As Integer = -1
     Private WithEvents Tmr As New Timer With {.Interval = 30}
 
     Public Sub New(ParamArray answers() As DialogResult)
@@ -31,6 +33,12 @@ Friend NotInheritable Class MsgAnswer
                 f.Close()
                 Continue For
             End If
+            Dim colours = Descendants(f).OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType().Name = "ColorComboBox")
+            If FontColour >= 0 AndAlso colours IsNot Nothing Then
+                colours.SelectedIndex = FontColour
+                Descendants(f).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                Continue For
+            End If
             If f.GetType().Name <> "MessageBoxForm" Then Continue For
             Dim text = f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic) _
                 .Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) CStr(fi.GetValue(f))) _
@@ -39,6 +47,10 @@ Friend NotInheritable Class MsgAnswer
             f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.Yes)
         Next
     End Sub
+
+    Private Shared Function Descendants(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Descendants(x)))
+    End Function
 
     ''' <summary>Handles events until the condition holds or the seconds pass; False on time out.</summary>
     Public Shared Function PumpUntil(cond As Func(Of Boolean), seconds As Integer) As Boolean

@@ -90,6 +90,11 @@ Public Class Settings1Tests
         f.Show()
         Assert.InRange(f.LB1.Top, 0, f.PIC1.Height \ 16)
         Assert.Equal("IPAGothic|IPAGothic", f.LBM1.Font.Name & "|" & f.LBM2.Font.Name)
+        ' The colour picked in the title's font dialog is kept for 登録.
+        Using ans As New MsgAnswer() With {.FontColour = 2}
+            f.Cmd13.PerformClick()
+        End Using
+        Assert.Equal(ColorTranslator.ToOle(Color.Green), 見出文字色)
         f.Close()
     End Sub
 

@@ -164,6 +164,11 @@ Public Class Settings2Tests
             f.PIC1.DrawToBitmap(b, New Rectangle(0, 0, b.Width, b.Height))
             Assert.Equal(ColorTranslator.FromWin32(ドラム枠色).ToArgb(), b.GetPixel(40, b.Height \ 2).ToArgb())
         End Using
+        ' The colour picked in the start text's font dialog is kept for 登録.
+        Using ans As New MsgAnswer() With {.FontColour = 2}
+            f.Cmd13.PerformClick()
+        End Using
+        Assert.Equal(ColorTranslator.ToOle(Color.Green), MltStart文字色)
         f.Close()
     End Sub
 
