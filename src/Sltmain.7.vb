@@ -236,7 +236,8 @@ Partial Public Class Sltmain
 
             ' Pending keys are handled after the recording is saved and before it is analysed;
             ' keys 1 and 2 leave without analysing. Key 3 sets SndCnt to 1, so the next recording
-            ' waits until SndCnt reaches 10 again.
+            ' waits until SndCnt reaches 10 again, and the timer's ticks in the dialog's own message
+            ' loop return at once (MkuActive), so no sound starts a draw behind it.
             If MkuKey = 1 Then
                 MaikuGRFHYO(4)
                 MkuKey = 0
@@ -253,7 +254,9 @@ Partial Public Class Sltmain
             ElseIf MkuKey = 3 Then
                 MkuKey = 0
                 SndCnt = 1
+                MkuActive = False
                 Ata_hyo.ShowDialog()
+                MkuActive = True
 
             End If
             If RealVoiceAnz() = True Then
