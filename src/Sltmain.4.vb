@@ -482,7 +482,7 @@ TOP_START:
 
 
                 Case 22
-                    If HeSig < SA3 And SA3 < (2 * HeSig) Then 'アップ 
+                    If HeSig <= SA3 And SA3 < (2 * HeSig) Then 'アップ 
                         DrmActLevel = 23
                         NTopAdd3 = (TopSpeed3 / 2)
                     End If 'アップ終了
@@ -996,7 +996,7 @@ TOP_START:
                 Case 22
                     ' This stage only waits for the distance window. The speed first changes in
                     ' stage 23.
-                    If HeSig < SA3 And SA3 < (2 * HeSig) Then 'アップ 
+                    If HeSig <= SA3 And SA3 < (2 * HeSig) Then 'アップ 
                         DrmActLevel = 23
                     End If
 

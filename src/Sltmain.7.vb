@@ -141,6 +141,8 @@ Partial Public Class Sltmain
             'BACK
             CAL = -(NW1 - Hdat(P1))
             If CAL < 0 Then CAL = CAL + HeGK
+            ' On symbol 1 itself the distance is a whole turn, which is 0.
+            If CAL >= HeGK Then CAL = CAL - HeGK
         End If
         Return CAL
     End Function

@@ -77,7 +77,7 @@ Partial Public Class Sltmain
                             DrmActLevel = 22
                         End If
                     Case 22     '２／３減速
-                        If (HeSig < KyokuSabun) And (KyokuSabun < (2 * HeSig)) Then
+                        If (HeSig <= KyokuSabun) And (KyokuSabun < (2 * HeSig)) Then
                             DrmActLevel = 23                               'ドラム２／３減速
                         End If
                     Case 23     '２／３減速
@@ -209,7 +209,7 @@ Partial Public Class Sltmain
                             DrmActLevel = 22
                         End If
                     Case 22     '２／３減速
-                        If (HeSig < KyokuSabun) And (KyokuSabun < (2 * HeSig)) Then
+                        If (HeSig <= KyokuSabun) And (KyokuSabun < (2 * HeSig)) Then
                             DrmActLevel = 23                               'ドラム２／３減速
                         End If
                     Case 23     '２／３減速

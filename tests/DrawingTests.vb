@@ -305,19 +305,26 @@ Public Class DrawingTests
         End Using
     End Sub
 
-    ''' <summary>The special reaches 15 and 16 of a win show and log the prize won, also when the
-    ''' symbol they start from gets no reach (ReachCut 5 of 8 symbols).</summary>
+    ''' <summary>A win through a special reach stops and shows and logs the prize won: 15 and 16 also
+    ''' when the symbol they start from gets no reach (ReachCut 5 of 8 symbols), 13 on a 400-pixel
+    ''' cell, where the reel rests on symbol 1, and 12 on a 450-pixel cell, whose top step is a cell.</summary>
     <Fact>
     Public Sub SpecialReachWinShowsThePrizeWon()
-        For Each last In {104, -1}
+        For Each c In {(15, 5, 0), (16, 5, 0), (13, 17, 400), (12, 17, 450)}
             FreshGame()
-            ReachCut = 5 : 特殊リーチ = 100 : リーチ確率 = 100
-            SpKakuRL(0) = -1 : SpKakuRL(1) = -1 : SpKakuRL(2) = -1 : SpKakuRL(3) = -1 : SpKakuRL(4) = last : KanSetA()
+            If c.Item3 > 0 Then DrmSizeA = False : DrmSizeValue = c.Item3 : DrmPlaceA = False : KanSetG()
+            ReachCut = c.Item2 : 特殊リーチ = 100 : リーチ確率 = 100
+            For i = 0 To 8 : SpKakuRL(i) = -1 : Next
+            If c.Item1 < 16 Then SpKakuRL(c.Item1 - 11) = 110
+            KanSetA()
             Array.Clear(KAK_P1, 0, 16) : KAK_P1(0) = 1 : RndSetWrite()
             Using ans As New MsgAnswer()
                 Dim m As New Sltmain()
                 m.Show()
-                Key(m, Keys.Return)
+                ' A reel that never stops is ended after a minute, so the result is missing.
+                Using dog As New Threading.Timer(Sub(o) GetType(Sltmain).GetField("FcEnd", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(m, True), Nothing, 60000, -1)
+                    Key(m, Keys.Return)
+                End Using
                 m.Close()
                 Assert.Contains("SltHyo|" & AtaName(0), ans.Shown)
             End Using
