@@ -2,7 +2,7 @@
 ''' ドラム画像: the image of the drums, or of the left, middle or right drum (DrmSetFlg 0, 1, 2) when
 ''' they differ (DrmUse3). The chosen image holds the Drm_suu symbols from the top; it is saved as
 ''' drmwork.bmp, drmwork2.bmp or drmwork3.bmp at the drum's size, with its first two cells again at
-''' the end so that the drawing's strip wraps (Sltmain.3 GamenSet_BOX).
+''' the end so that the drawing's strip wraps (Sltmain.DrumSpin GamenSet_BOX).
 ''' </summary>
 Public Class S_rnd3
 
