@@ -460,21 +460,21 @@ Module A_main
         ' Any failure jumps to the handler, which warns the operator and returns normally instead
         ' of raising an error.
         On Error GoTo ErrorClrLog
-        Dim oldFileNum As Integer
+        Dim FLNO As Integer
 
         '----- 一旦クローズする -----
-        oldFileNum = FreeFile()
-        FileClose(oldFileNum)
+        FLNO = FreeFile()
+        FileClose(FLNO)
         '----- 出力モードで開く -----
-        FileOpen(oldFileNum, LogFlName, OpenMode.Output)
+        FileOpen(FLNO, LogFlName, OpenMode.Output)
         '----- クローズする -----
-        FileClose(oldFileNum)
+        FileClose(FLNO)
 
         System.IO.File.Delete(UsrFlName)
         Exit Sub
 
 ErrorClrLog:               'エラー処理
-        FileClose(oldFileNum)       'クローズする
+        FileClose(FLNO)       'クローズする
         Dim rncd As Int64
         rncd = MsgBox("ﾛｸﾞのｸﾘｱができません！", vbExclamation Or vbOKOnly, "log clear")
     End Sub

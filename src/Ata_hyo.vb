@@ -31,7 +31,7 @@ Public Class Ata_hyo
         Close()
     End Sub
 
-    Private Sub LV1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LV1.MouseDown, LB1.MouseDown
+    Private Sub LV1_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LV1.MouseDown, LB1.MouseDown
         ' Closed after the list has handled the press: Mono's ListView still reads its items then.
         BeginInvoke(New MethodInvoker(AddressOf Close))
     End Sub

@@ -595,32 +595,32 @@ Public Class S_rnd5
         LB2.ForeColor = ColorTranslator.FromWin32(アタリ文字色)
         LSB2.ForeColor = ColorTranslator.FromWin32(アタリ文字色)
 
-        Dim W As Single
-        W = LB2.Font.Size
+        Dim FONTSIZE As Single
+        FONTSIZE = LB2.Font.Size
 
         ' Size and the label's existing style are kept. The stored flags only add bold or italic
         ' and never clear a style already on the label.
-        LB2.Font = New Font(アタリFONT, W, LB2.Font.Style)
+        LB2.Font = New Font(アタリFONT, FONTSIZE, LB2.Font.Style)
         If アタリBOLD = True Then
-            LB2.Font = New Font(アタリFONT, W, LB2.Font.Style Or FontStyle.Bold)
+            LB2.Font = New Font(アタリFONT, FONTSIZE, LB2.Font.Style Or FontStyle.Bold)
         End If
         If アタリITALIC = True Then
-            LB2.Font = New Font(アタリFONT, W, LB2.Font.Style Or FontStyle.Italic)
+            LB2.Font = New Font(アタリFONT, FONTSIZE, LB2.Font.Style Or FontStyle.Italic)
         End If
 
         LB3.ForeColor = ColorTranslator.FromWin32(ハズレ文字色)
         LSB3.ForeColor = ColorTranslator.FromWin32(ハズレ文字色)
-        W = LB3.Font.Size
+        FONTSIZE = LB3.Font.Size
 
-        LB3.Font = New Font(ハズレFONT, W, LB3.Font.Style)
+        LB3.Font = New Font(ハズレFONT, FONTSIZE, LB3.Font.Style)
 
         If ハズレBOLD = True Then
 
 
-            LB3.Font = New Font(ハズレFONT, W, LB3.Font.Style Or FontStyle.Bold)
+            LB3.Font = New Font(ハズレFONT, FONTSIZE, LB3.Font.Style Or FontStyle.Bold)
         End If
         If ハズレITALIC = True Then
-            LB3.Font = New Font(ハズレFONT, W, LB3.Font.Style Or FontStyle.Italic)
+            LB3.Font = New Font(ハズレFONT, FONTSIZE, LB3.Font.Style Or FontStyle.Italic)
         End If
 
 
@@ -633,25 +633,25 @@ Public Class S_rnd5
         LB47.ForeColor = ColorTranslator.FromWin32(本数文字色)
         LB48.ForeColor = ColorTranslator.FromWin32(本数文字色)
 
-        W = LB41.Font.Size
-        LB41.Font = New Font(本数FONT, W, LB41.Font.Style)
+        FONTSIZE = LB41.Font.Size
+        LB41.Font = New Font(本数FONT, FONTSIZE, LB41.Font.Style)
 
         If 本数BOLD = True Then
-            LB41.Font = New Font(本数FONT, W, LB41.Font.Style Or FontStyle.Bold)
+            LB41.Font = New Font(本数FONT, FONTSIZE, LB41.Font.Style Or FontStyle.Bold)
         End If
         If 本数ITALIC = True Then
-            LB41.Font = New Font(本数FONT, W, LB41.Font.Style Or FontStyle.Italic)
+            LB41.Font = New Font(本数FONT, FONTSIZE, LB41.Font.Style Or FontStyle.Italic)
         End If
 
         ' The other seven rows copy LB41's final face, size and style so the whole list renders
         ' alike.
-        LB42.Font = New Font(本数FONT, W, LB41.Font.Style)
-        LB43.Font = New Font(本数FONT, W, LB41.Font.Style)
-        LB44.Font = New Font(本数FONT, W, LB41.Font.Style)
-        LB45.Font = New Font(本数FONT, W, LB41.Font.Style)
-        LB46.Font = New Font(本数FONT, W, LB41.Font.Style)
-        LB47.Font = New Font(本数FONT, W, LB41.Font.Style)
-        LB48.Font = New Font(本数FONT, W, LB41.Font.Style)
+        LB42.Font = New Font(本数FONT, FONTSIZE, LB41.Font.Style)
+        LB43.Font = New Font(本数FONT, FONTSIZE, LB41.Font.Style)
+        LB44.Font = New Font(本数FONT, FONTSIZE, LB41.Font.Style)
+        LB45.Font = New Font(本数FONT, FONTSIZE, LB41.Font.Style)
+        LB46.Font = New Font(本数FONT, FONTSIZE, LB41.Font.Style)
+        LB47.Font = New Font(本数FONT, FONTSIZE, LB41.Font.Style)
+        LB48.Font = New Font(本数FONT, FONTSIZE, LB41.Font.Style)
 
         LBM1.BackColor = ColorTranslator.FromWin32(スタート背景色)
         LBM2.BackColor = ColorTranslator.FromWin32(加速背景色)
@@ -678,18 +678,18 @@ Public Class S_rnd5
         TXT4.Text = 減速文字
         TXT5.Text = 停止文字
 
-        W = LBM1.Font.Size
-        LBM1.Font = New Font(SBFONT, W, LBM1.Font.Style)
+        FONTSIZE = LBM1.Font.Size
+        LBM1.Font = New Font(SBFONT, FONTSIZE, LBM1.Font.Style)
         If SBBOLD = True Then
-            LBM1.Font = New Font(SBFONT, W, LBM1.Font.Style Or FontStyle.Bold)
+            LBM1.Font = New Font(SBFONT, FONTSIZE, LBM1.Font.Style Or FontStyle.Bold)
         End If
         If SBITALIC = True Then
-            LBM1.Font = New Font(SBFONT, W, LBM1.Font.Style Or FontStyle.Italic)
+            LBM1.Font = New Font(SBFONT, FONTSIZE, LBM1.Font.Style Or FontStyle.Italic)
         End If
-        LBM2.Font = New Font(SBFONT, W, LBM1.Font.Style)
-        LBM3.Font = New Font(SBFONT, W, LBM1.Font.Style)
-        LBM4.Font = New Font(SBFONT, W, LBM1.Font.Style)
-        LBM5.Font = New Font(SBFONT, W, LBM1.Font.Style)
+        LBM2.Font = New Font(SBFONT, FONTSIZE, LBM1.Font.Style)
+        LBM3.Font = New Font(SBFONT, FONTSIZE, LBM1.Font.Style)
+        LBM4.Font = New Font(SBFONT, FONTSIZE, LBM1.Font.Style)
+        LBM5.Font = New Font(SBFONT, FONTSIZE, LBM1.Font.Style)
 
     End Sub
 
@@ -702,9 +702,9 @@ Public Class S_rnd5
         ' data as invalid and closes the form.
         On Error GoTo L0
 
-        Dim X As Long
-        X = MsgBox("設定を登録しますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "確認")
-        If X <> vbYes Then Exit Sub
+        Dim RTNCODE As Long
+        RTNCODE = MsgBox("設定を登録しますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "確認")
+        If RTNCODE <> vbYes Then Exit Sub
 
         ' Only this call saves. Every handler above has already written its choice into the
         ' settings values when it was picked, so answering No here does not undo those
@@ -715,7 +715,7 @@ Public Class S_rnd5
         Me.Close()
         Exit Sub
 L0:
-        X = MsgBox("データが不正です。", MsgBoxStyle.Exclamation, "登録エラー")
+        RTNCODE = MsgBox("データが不正です。", MsgBoxStyle.Exclamation, "登録エラー")
         Me.Close()
 
     End Sub

@@ -6,7 +6,7 @@
 Public Class S_sp3
 
     ''' <summary>The event (3 to 5) whose file the MySound alias plays; 0 while none plays.</summary>
-    Private TstR1 As Integer
+    Private TstNo As Integer
     'MCI関数
     Private Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, _
        ByVal lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Integer
@@ -56,10 +56,10 @@ Public Class S_sp3
     '----------------------------------------------
     Private Sub CmdT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdT3.Click, CmdT4.Click, CmdT5.Click
         Dim N As Integer = CtrlArr.GetIndex(sender, {CmdT3, CmdT4, CmdT5}) + 3
-        Dim Playing As Integer = TstR1
+        Dim Playing As Integer = TstNo
         Call TstSTP()
         If Playing = N Then Exit Sub
-        TstR1 = N
+        TstNo = N
         sender.Text = "STOP"
         ' The quotes keep paths with spaces as one MCI argument.
         mciSendString(String.Format("open ""{0}"" alias MySound", Me.Controls("TXT" & N).Text), "", 0, 0)
@@ -67,11 +67,11 @@ Public Class S_sp3
     End Sub
 
     Private Sub TstSTP()
-        If TstR1 = 0 Then Exit Sub
+        If TstNo = 0 Then Exit Sub
         mciSendString("stop MySound", "", 0, 0)
         mciSendString("close MySound", "", 0, 0)
-        Me.Controls("CmdT" & TstR1).Text = "テスト"
-        TstR1 = 0
+        Me.Controls("CmdT" & TstNo).Text = "テスト"
+        TstNo = 0
     End Sub
 
     '----------------------------------------------------------------

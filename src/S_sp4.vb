@@ -202,9 +202,9 @@ Public Class S_sp4
                 ' through PICT_CAL1.
                 OP1.Checked = True
                 Try
-                    Dim FIOCH As Image = Image.FromFile(BackGamFNM)
-                    PIC1.Image = New Bitmap(FIOCH)
-                    FIOCH.Dispose()
+                    Dim BMP0 As Image = Image.FromFile(BackGamFNM)
+                    PIC1.Image = New Bitmap(BMP0)
+                    BMP0.Dispose()
                 Catch ex As Exception
                     MsgBox(ex.Message, vbExclamation, "LOAD ERR")
                 End Try
@@ -339,9 +339,9 @@ Public Class S_sp4
         On Error Resume Next
         If OP1.Checked Then
             BackGamUse = True
-            Dim FIOCH As Image = Image.FromFile(BackGamFNM)
-            PIC1.Image = New Bitmap(FIOCH)
-            FIOCH.Dispose()
+            Dim BMP0 As Image = Image.FromFile(BackGamFNM)
+            PIC1.Image = New Bitmap(BMP0)
+            BMP0.Dispose()
             PICT_CAL1()
         End If
     End Sub
@@ -370,10 +370,10 @@ Public Class S_sp4
         If ofd.ShowDialog() = DialogResult.OK Then
             BackGamFNM = ofd.FileName
             TXT1.Text = BackGamFNM
-            Dim FIOCH As Image = Image.FromFile(BackGamFNM)
+            Dim BMP0 As Image = Image.FromFile(BackGamFNM)
             If PIC1.Image IsNot Nothing Then PIC1.Image.Dispose()
-            PIC1.Image = New Bitmap(FIOCH)
-            FIOCH.Dispose()
+            PIC1.Image = New Bitmap(BMP0)
+            BMP0.Dispose()
             PICT_CAL1()
         End If
     End Sub
@@ -396,58 +396,58 @@ Public Class S_sp4
         End If
     End Sub
     Private Sub PICT_CAL1()
-        Dim vFIOHG As Long
-        Dim vFIOHS As Long
-        Dim FIOTH As Single
-        Dim FIOTS As Single
-        Dim HGHS1 As String
-        Dim HGHS2 As String
+        Dim PWIDTH As Long
+        Dim PHEIGHT As Long
+        Dim BAIX As Single
+        Dim BAIY As Single
+        Dim FLS As String
+        Dim SIS As String
 
         ' A separate load reads the dimensions and is disposed at once, so it does not keep
         ' holding the file.
-        Dim FIOCH As Image = Image.FromFile(BackGamFNM)
-        vFIOHG = FIOCH.Width
-        vFIOHS = FIOCH.Height
-        FIOCH.Dispose()
+        Dim BMP0 As Image = Image.FromFile(BackGamFNM)
+        PWIDTH = BMP0.Width
+        PHEIGHT = BMP0.Height
+        BMP0.Dispose()
 
-        HGHS1 = "ファイルサイズ : " & Format(FileLen(BackGamFNM), "#,###") & " Byte"
-        HGHS2 = " 画像サイズ : " & vFIOHG & "×" & vFIOHS & " DOT"
+        FLS = "ファイルサイズ : " & Format(FileLen(BackGamFNM), "#,###") & " Byte"
+        SIS = " 画像サイズ : " & PWIDTH & "×" & PHEIGHT & " DOT"
 
         ' The scale is the screen size divided by the image size. For example, a 1280×720 image on
         ' a 1920×1080 screen gives 1.50×1.50. A zero dimension leaves that ratio at 0.
-        If vFIOHG >= 1 Then FIOTH = GAM_W / vFIOHG
-        If vFIOHS >= 1 Then FIOTS = GAM_H / vFIOHS
+        If PWIDTH >= 1 Then BAIX = GAM_W / PWIDTH
+        If PHEIGHT >= 1 Then BAIY = GAM_H / PHEIGHT
 
-        LL1.Text = HGHS1 & "  " & HGHS2 & "  " & "伸縮率 : " & Format(FIOTH, "0.00") & "×" & Format(FIOTS, "0.00") & " (倍)"
+        LL1.Text = FLS & "  " & SIS & "  " & "伸縮率 : " & Format(BAIX, "0.00") & "×" & Format(BAIY, "0.00") & " (倍)"
     End Sub
     Private Sub PICT_CAL2()
-        Dim vFIOHG As Long
-        Dim vFIOHS As Long
-        Dim FIOTH As Single
-        Dim FIOTS As Single
-        Dim HGHS1 As String
-        Dim HGHS2 As String
+        Dim PWIDTH As Long
+        Dim PHEIGHT As Long
+        Dim BAIX As Single
+        Dim BAIY As Single
+        Dim FLS As String
+        Dim SIS As String
 
-        Dim FIOCH As Image = Image.FromFile(UpGamFnm)
-        vFIOHG = FIOCH.Width
-        vFIOHS = FIOCH.Height
-        FIOCH.Dispose()
+        Dim BMP0 As Image = Image.FromFile(UpGamFnm)
+        PWIDTH = BMP0.Width
+        PHEIGHT = BMP0.Height
+        BMP0.Dispose()
 
         ' The menu image must be at least 350×100. A smaller one turns the option off, but its
         ' details are still shown.
-        If vFIOHG < 350 Or vFIOHS < 100 Then
+        If PWIDTH < 350 Or PHEIGHT < 100 Then
             MsgBox("設定した画像が小さすぎます。", vbExclamation, "制限")
             OP4.Checked = True
             UpGamUse = False
         End If
 
-        HGHS1 = "ファイルサイズ : " & Format(FileLen(UpGamFnm), "#,###") & " Byte"
-        HGHS2 = " 画像サイズ : " & vFIOHG & "×" & vFIOHS & " DOT"
+        FLS = "ファイルサイズ : " & Format(FileLen(UpGamFnm), "#,###") & " Byte"
+        SIS = " 画像サイズ : " & PWIDTH & "×" & PHEIGHT & " DOT"
 
-        If vFIOHG >= 1 Then FIOTH = GAM_W / vFIOHG
-        If vFIOHS >= 1 Then FIOTS = GAM_H / vFIOHS
+        If PWIDTH >= 1 Then BAIX = GAM_W / PWIDTH
+        If PHEIGHT >= 1 Then BAIY = GAM_H / PHEIGHT
 
-        LL2.Text = HGHS1 & "  " & HGHS2 & "  " & "伸縮率 : " & Format(FIOTH, "0.00") & "×" & Format(FIOTS, "0.00") & " (倍)"
+        LL2.Text = FLS & "  " & SIS & "  " & "伸縮率 : " & Format(BAIX, "0.00") & "×" & Format(BAIY, "0.00") & " (倍)"
     End Sub
 
     Private Sub CmdUpd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdUpd.Click
@@ -506,36 +506,28 @@ MsgEss:
         If BackGamUse = False Then
             PIC1.BackColor = ColorTranslator.FromWin32(抽選背景色)
         End If
-        Dim pxx As Single
-        Dim pxy As Single
-        Dim pyx As Single
-        Dim pyy As Single
-        ' pxx is the vertical scale and pyx the horizontal one from screen to preview. The drum
+        Dim BAIY As Single
+        Dim WakuH As Single
+        Dim BAIX As Single
+        Dim DrmW As Single
+        ' BAIY is the vertical scale and BAIX the horizontal one from screen to preview. The drum
         ' frame is three cells, each DrmSizeValue wide and 1.5 × DrmSizeValue tall. For example,
         ' with 1920×1080 shown at 320×180 the scale is 1/6, so a DrmSizeValue of 300 draws 50 px
         ' cells 75 px tall.
-        pxx = PIC1.Height / GAM_H
-        pyx = PIC1.Width / GAM_W
-        pxy = pxx * (DrmSizeValue + DrmSizeValue / 2) '           縦（Ｙ）
-        pyy = pyx * (DrmSizeValue) '           横（Ｘ）
+        BAIY = PIC1.Height / GAM_H
+        BAIX = PIC1.Width / GAM_W
+        WakuH = BAIY * (DrmSizeValue + DrmSizeValue / 2) '           縦（Ｙ）
+        DrmW = BAIX * (DrmSizeValue) '           横（Ｘ）
         Dim p As New Pen(ColorTranslator.FromWin32(ドラム枠色))
-        Dim p2 As Single
-        Dim p3 As Single
-        p3 = pxx * DrmPlaceY
-        p2 = pyx * DrmPlaceX
         p.Width = 1
         Dim PX21 As Single
-        Dim PX22 As Single
         Dim PY21 As Single
-        Dim PY22 As Single
 
-        PX21 = p2
-        PX22 = p2
-        PY21 = p3
-        PY22 = p3
-        e.Graphics.DrawRectangle(p, PX21, PY21, 3 * pyy, pxy)
-        e.Graphics.DrawLine(p, PX21 + pyy, PY21, PX21 + pyy, PY21 + pxy)
-        e.Graphics.DrawLine(p, PX21 + pyy * 2, PY21, PX21 + pyy * 2, PY21 + pxy)
+        PX21 = BAIX * DrmPlaceX
+        PY21 = BAIY * DrmPlaceY
+        e.Graphics.DrawRectangle(p, PX21, PY21, 3 * DrmW, WakuH)
+        e.Graphics.DrawLine(p, PX21 + DrmW, PY21, PX21 + DrmW, PY21 + WakuH)
+        e.Graphics.DrawLine(p, PX21 + DrmW * 2, PY21, PX21 + DrmW * 2, PY21 + WakuH)
 
 
         p.Dispose()
@@ -544,30 +536,24 @@ MsgEss:
     Private Sub Picdraw1()
         ' Uses the same geometry as PIC1_Paint. Keep the two in step.
         Dim g As Graphics = Me.PIC1.CreateGraphics()
-        Dim pxx As Single
-        Dim pxy As Single
-        Dim pyx As Single
-        Dim pyy As Single
-        pxx = PIC1.Height / GAM_H
-        pyx = PIC1.Width / GAM_W
-        pxy = pxx * (DrmSizeValue + DrmSizeValue / 2) '           縦（Ｙ）
-        pyy = pyx * (DrmSizeValue) '           横（Ｘ）
+        Dim BAIY As Single
+        Dim WakuH As Single
+        Dim BAIX As Single
+        Dim DrmW As Single
+        BAIY = PIC1.Height / GAM_H
+        BAIX = PIC1.Width / GAM_W
+        WakuH = BAIY * (DrmSizeValue + DrmSizeValue / 2) '           縦（Ｙ）
+        DrmW = BAIX * (DrmSizeValue) '           横（Ｘ）
         Dim p As New Pen(ColorTranslator.FromWin32(ドラム枠色))
-        Dim p2 As Single
-        Dim p3 As Single
-        p3 = pxx * DrmPlaceY
-        p2 = pyx * DrmPlaceX
         p.Width = 1
         Dim PX21 As Single
-        Dim PX22 As Single
         Dim PY21 As Single
-        Dim PY22 As Single
 
-        PX21 = p2 : PX22 = p2
-        PY21 = p3 : PY22 = p3
-        g.DrawRectangle(p, PX21, PY21, 3 * pyy, pxy)
-        g.DrawLine(p, PX21 + pyy, PY21, PX21 + pyy, PY21 + pxy)
-        g.DrawLine(p, PX21 + pyy * 2, PY21, PX21 + pyy * 2, PY21 + pxy)
+        PX21 = BAIX * DrmPlaceX
+        PY21 = BAIY * DrmPlaceY
+        g.DrawRectangle(p, PX21, PY21, 3 * DrmW, WakuH)
+        g.DrawLine(p, PX21 + DrmW, PY21, PX21 + DrmW, PY21 + WakuH)
+        g.DrawLine(p, PX21 + DrmW * 2, PY21, PX21 + DrmW * 2, PY21 + WakuH)
 
 
         p.Dispose()
@@ -587,10 +573,10 @@ MsgEss:
         If ofd.ShowDialog() = DialogResult.OK Then
             UpGamFnm = ofd.FileName
             TXT2.Text = UpGamFnm
-            Dim FIOCH As Image = Image.FromFile(UpGamFnm)
+            Dim BMP0 As Image = Image.FromFile(UpGamFnm)
             If PIC2.Image IsNot Nothing Then PIC2.Image.Dispose()
-            PIC2.Image = New Bitmap(FIOCH)
-            FIOCH.Dispose()
+            PIC2.Image = New Bitmap(BMP0)
+            BMP0.Dispose()
             PICT_CAL2()
         End If
     End Sub

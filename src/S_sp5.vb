@@ -215,8 +215,8 @@ ERR1:
         Dim FLS As String
         Dim SIS As String
         Dim MSS As String
-        Dim NIX As Single
-        Dim NIY As Single
+        Dim BAIX As Single
+        Dim BAIY As Single
         Dim BMP1 As Image
 
         ' The image is opened only to read its size and is disposed right away.
@@ -230,14 +230,14 @@ ERR1:
         SIS = " 画像サイズ : " & PWIDTH & "×" & PHEIGHT & " DOT"
         ' A zero dimension leaves the ratio at 0 and shows 0.00 instead of dividing by zero.
         If PWIDTH >= 1 Then
-            NIX = A_main.GAM_W / PWIDTH
+            BAIX = A_main.GAM_W / PWIDTH
         End If
         If PHEIGHT >= 1 Then
-            NIY = A_main.GAM_H / PHEIGHT
+            BAIY = A_main.GAM_H / PHEIGHT
         End If
 
         ' Scale from image to screen, e.g. GAM_W 1920 and a 640-dot wide image gives 3.00.
-        MSS = "伸縮率 : " & Format(NIX, "0.00") & "×" & Format(NIY, "0.00") & " (倍)"
+        MSS = "伸縮率 : " & Format(BAIX, "0.00") & "×" & Format(BAIY, "0.00") & " (倍)"
 
         LL2.Text = FLS & "  " & SIS & "  " & MSS
 

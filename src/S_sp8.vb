@@ -442,27 +442,22 @@ Public Class S_sp8
     End Sub
     Private Sub PIC1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PIC1.Paint
         '
-        Dim AX, AX2 As Single
-        Dim ii As System.Drawing.SolidBrush
-        Dim aa As Graphics
+        Dim AX As Single
+        Dim sb As System.Drawing.SolidBrush
         '
         Dim myPen As New Pen(System.Drawing.ColorTranslator.FromWin32(ドラム枠色))
         myPen.Width = 3
         '
         AX = PIC1.Height / 4
-        AX2 = 3 * PIC1.Width / 5
 
         '
-        aa = Me.CreateGraphics
-        '
-        ii = New System.Drawing.SolidBrush(System.Drawing.ColorTranslator.FromWin32(抽選背景色))
-        e.Graphics.FillRectangle(ii, 0, 0, PIC1.Width, PIC1.Height)
+        sb = New System.Drawing.SolidBrush(System.Drawing.ColorTranslator.FromWin32(抽選背景色))
+        e.Graphics.FillRectangle(sb, 0, 0, PIC1.Width, PIC1.Height)
         e.Graphics.DrawRectangle(myPen, 40, AX, 240, 2 * AX)
         e.Graphics.DrawLine(myPen, 120, AX, 120, 3 * AX)
         e.Graphics.DrawLine(myPen, 200, AX, 200, 3 * AX)
         '
-        aa.Dispose()
-        ii.Dispose()
+        sb.Dispose()
         myPen.Dispose()
 
     End Sub
@@ -501,18 +496,18 @@ Public Class S_sp8
     Private Sub Cmd13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd13.Click
         '
         Dim FDg As System.Windows.Forms.FontDialog
-        Dim XX As Single
+        Dim FONTSIZE As Single
         '
         FDg = New System.Windows.Forms.FontDialog
         '
-        XX = LB8.Font.Size
+        FONTSIZE = LB8.Font.Size
         '
         With FDg
             .ShowColor = True
             ' MinSize and MaxSize are both set to the current size, so the dialog can change only
             ' the face, style and colour. Gamen_Set rebuilds this font at a fixed size anyway.
-            .MinSize = XX
-            .MaxSize = XX
+            .MinSize = FONTSIZE
+            .MaxSize = FONTSIZE
             .Font = LB8.Font
             .Color = LB8.ForeColor
             If .ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -558,16 +553,16 @@ Public Class S_sp8
     End Sub
     Private Sub Cmd23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd23.Click
         Dim FDg As System.Windows.Forms.FontDialog
-        Dim XX As Single
+        Dim FONTSIZE As Single
         '
         FDg = New System.Windows.Forms.FontDialog
 
-        XX = LB5.Font.Size
+        FONTSIZE = LB5.Font.Size
 
         With FDg
             .ShowColor = True
-            .MinSize = XX
-            .MaxSize = XX
+            .MinSize = FONTSIZE
+            .MaxSize = FONTSIZE
             .Font = LB5.Font
             .Color = LB5.ForeColor
             If .ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -614,16 +609,16 @@ Public Class S_sp8
     End Sub
     Private Sub Cmd33_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd33.Click
         Dim FDg As System.Windows.Forms.FontDialog
-        Dim XX As Single
+        Dim FONTSIZE As Single
         '
         FDg = New System.Windows.Forms.FontDialog
         '
-        XX = LB6.Font.Size
+        FONTSIZE = LB6.Font.Size
         '
         With FDg
             .ShowColor = True
-            .MinSize = XX
-            .MaxSize = XX
+            .MinSize = FONTSIZE
+            .MaxSize = FONTSIZE
             .Font = LB6.Font
             .Color = LB6.ForeColor
             If .ShowDialog() = Windows.Forms.DialogResult.OK Then

@@ -69,16 +69,16 @@ Public Class S_sp9
     ''' size wide and 1.5 × the size high, scaled from the screen to the preview.
     ''' </summary>
     Private Sub PIC1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PIC1.Paint
-        Dim pxx As Single = PIC1.Height / GAM_H
-        Dim pyx As Single = PIC1.Width / GAM_W
-        Dim pxy As Single = pxx * 1.5 * NUMS.Value '           縦（Ｙ）
-        Dim pyy As Single = pyx * NUMS.Value '           横（Ｘ）
-        Dim PX21 As Single = pyx * NUMX.Value
-        Dim PY21 As Single = pxx * NUMY.Value
+        Dim BAIY As Single = PIC1.Height / GAM_H
+        Dim BAIX As Single = PIC1.Width / GAM_W
+        Dim WakuH As Single = BAIY * 1.5 * NUMS.Value '           縦（Ｙ）
+        Dim DrmW As Single = BAIX * NUMS.Value '           横（Ｘ）
+        Dim PX21 As Single = BAIX * NUMX.Value
+        Dim PY21 As Single = BAIY * NUMY.Value
         Using p As New Pen(ColorTranslator.FromWin32(ドラム枠色))
-            e.Graphics.DrawRectangle(p, PX21, PY21, 3 * pyy, pxy)
-            e.Graphics.DrawLine(p, PX21 + pyy, PY21, PX21 + pyy, PY21 + pxy)
-            e.Graphics.DrawLine(p, PX21 + pyy * 2, PY21, PX21 + pyy * 2, PY21 + pxy)
+            e.Graphics.DrawRectangle(p, PX21, PY21, 3 * DrmW, WakuH)
+            e.Graphics.DrawLine(p, PX21 + DrmW, PY21, PX21 + DrmW, PY21 + WakuH)
+            e.Graphics.DrawLine(p, PX21 + DrmW * 2, PY21, PX21 + DrmW * 2, PY21 + WakuH)
         End Using
     End Sub
 

@@ -147,23 +147,23 @@ ErrFinish:
 
     Private Sub CmdS1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdS1.Click
         '外部操作作業ファイルを新規作成する
-        Dim ofdTxt As New SaveFileDialog()
+        Dim sfdTxt As New SaveFileDialog()
 
-        ofdTxt.Title = "作業ファイル新規作成"
-        ofdTxt.InitialDirectory = My.Application.Info.DirectoryPath & "\"
-        ofdTxt.FileName = OutFlName
-        ofdTxt.Filter = "外部作業ﾌｧｲﾙ(TXT)|*.TXT"
-        ofdTxt.FilterIndex = 2
-        ofdTxt.RestoreDirectory = True
-        ofdTxt.ShowHelp = True
-        ofdTxt.CreatePrompt = True
+        sfdTxt.Title = "作業ファイル新規作成"
+        sfdTxt.InitialDirectory = My.Application.Info.DirectoryPath & "\"
+        sfdTxt.FileName = OutFlName
+        sfdTxt.Filter = "外部作業ﾌｧｲﾙ(TXT)|*.TXT"
+        sfdTxt.FilterIndex = 2
+        sfdTxt.RestoreDirectory = True
+        sfdTxt.ShowHelp = True
+        sfdTxt.CreatePrompt = True
 
-        If ofdTxt.ShowDialog() = DialogResult.OK Then
+        If sfdTxt.ShowDialog() = DialogResult.OK Then
             ' Only the text box changes; OutFlName takes this path when up_data runs on
             ' registration.
-            Txt1.Text = ofdTxt.FileName
+            Txt1.Text = sfdTxt.FileName
         End If
-        ofdTxt.Dispose()
+        sfdTxt.Dispose()
 
     End Sub
 End Class

@@ -4,7 +4,7 @@ Public Class S_tr5
         Dispose()
     End Sub
 
-    Private Sub S_tr2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub S_tr5_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             KanRead1()
             KanReadD()

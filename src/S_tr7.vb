@@ -26,14 +26,14 @@ Public Class S_tr7
     End Sub
 
     Private Sub BT1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT1.Click
-        Dim msgboxresult As Long
-        msgboxresult = MsgBox("設定を解除しますか？", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "設定解除")
-        If msgboxresult = vbYes Then
+        Dim ansr As Long
+        ansr = MsgBox("設定を解除しますか？", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "設定解除")
+        If ansr = vbYes Then
             ' Only the mode is turned off; the entries and title stay stored.
             Call KanReadC()
             CzMode = False
             Call KanSetC()
-            msgboxresult = MsgBox("システムのカスタマイズ設定を解除しました！" + vbCrLf + "次回の起動から有効になります。", MsgBoxStyle.Information, "確認")
+            ansr = MsgBox("システムのカスタマイズ設定を解除しました！" + vbCrLf + "次回の起動から有効になります。", MsgBoxStyle.Information, "確認")
             Close()
         Else
         End If
@@ -41,18 +41,18 @@ Public Class S_tr7
 
     Private Sub BT3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT3.Click
         On Error GoTo e1
-        Dim msgboxresult As Long
-        msgboxresult = MsgBox("設定を登録しますか？", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "確認")
-        If msgboxresult = vbYes Then
+        Dim ansr As Long
+        ansr = MsgBox("設定を登録しますか？", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "確認")
+        If ansr = vbYes Then
             ' CzSet to 0 first; the password dialog must leave it at 0 for saving to go on.
             CzSgy = 0
             S_tr7_p1.ShowDialog()
             If CzSgy <> 0 Then
-                msgboxresult = MsgBox("キャンセルされました！", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "パスワード設定")
+                ansr = MsgBox("キャンセルされました！", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "パスワード設定")
                 Exit Sub
             End If
             If CzSgy = 0 Then
-                msgboxresult = MsgBox("システムのカスタマイズが設定されました！" + vbCrLf + "次回の起動から有効になります。", MsgBoxStyle.Information, "確認")
+                ansr = MsgBox("システムのカスタマイズが設定されました！" + vbCrLf + "次回の起動から有効になります。", MsgBoxStyle.Information, "確認")
             End If
             CzMode = True
             ' up_data must run before KanSetC so the boxes and title are what gets written.
@@ -63,7 +63,7 @@ Public Class S_tr7
         End If
         Exit Sub
 e1:
-        msgboxresult = MsgBox("データが不正です。", MsgBoxStyle.Information)
+        ansr = MsgBox("データが不正です。", MsgBoxStyle.Information)
         Close()
     End Sub
 
@@ -77,9 +77,9 @@ e1:
     End Sub
 
     Private Sub BT2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT2.Click
-        Dim msgboxresult As Long
-        msgboxresult = MsgBox("設定をクリアしますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "設定クリア")
-        If msgboxresult = vbYes Then
+        Dim ansr As Long
+        ansr = MsgBox("設定をクリアしますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "設定クリア")
+        If ansr = vbYes Then
             For i1 As Integer = 1 To 26
                 CzSet(i1) = 0
                 CKX(i1).Checked = False
@@ -89,16 +89,16 @@ e1:
             CzMode = False
             TX1.Text = ""
             Call KanSetC()
-            msgboxresult = MsgBox("システムのカスタマイズ設定をクリアしました！" + vbCrLf + "次回の起動から有効になります。", MsgBoxStyle.Information, "確認")
+            ansr = MsgBox("システムのカスタマイズ設定をクリアしました！" + vbCrLf + "次回の起動から有効になります。", MsgBoxStyle.Information, "確認")
             Close()
         Else
         End If
     End Sub
 
     Private Sub BT4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT4.Click
-        Dim msgboxresult As Long
-        msgboxresult = MsgBox("すべてのメニューをチェックしますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "オールチェック")
-        If msgboxresult = vbYes Then
+        Dim ansr As Long
+        ansr = MsgBox("すべてのメニューをチェックしますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "オールチェック")
+        If ansr = vbYes Then
             For i1 As Integer = 1 To 26
                 ' Nothing is written here; the boxes reach CzSet only when BT3 runs up_data.
                 CzSet(i1) = 0

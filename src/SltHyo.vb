@@ -11,7 +11,7 @@ Public Class SltHyo
     End Sub
 
     Private Sub SltHyo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim Size As Single = GAM_H / 8
+        Dim FONTSIZE As Single = GAM_H / 8
         Dim Syu As Integer
         Me.Bounds = New Rectangle(0, 0, GAM_W, GAM_H)
         LB1.Parent = PIC1
@@ -21,10 +21,10 @@ Public Class SltHyo
         Select Case WIN_NO
             Case 1 To 16
                 LB1.Text = AtaName(WIN_NO - 1)
-                LabelStyle(LB1, アタリFONT, アタリBOLD, アタリITALIC, アタリ文字色, アタリ背景色, Size)
+                LabelStyle(LB1, アタリFONT, アタリBOLD, アタリITALIC, アタリ文字色, アタリ背景色, FONTSIZE)
             Case 17, 18
                 LB1.Text = HazName(WIN_NO - 17)
-                LabelStyle(LB1, ハズレFONT, ハズレBOLD, ハズレITALIC, ハズレ文字色, ハズレ背景色, Size)
+                LabelStyle(LB1, ハズレFONT, ハズレBOLD, ハズレITALIC, ハズレ文字色, ハズレ背景色, FONTSIZE)
             Case Else
                 ' 終了表示: each tier's name and how many were won.
                 LB1.Text = "抽選終了"
@@ -42,11 +42,11 @@ Public Class SltHyo
         If MltGoSuu >= 2 And WIN_NO <= 18 Then
             If WIN_NO <= 16 Then
                 LB2.Text = MltAtaSuu & "本"
-                LabelStyle(LB2, MltHyoAtaFONT, MltHyoAtaBOLD, MltHyoAtaITALIC, MltHyoAta文字色, MltHyoAta背景色, Size / 3)
+                LabelStyle(LB2, MltHyoAtaFONT, MltHyoAtaBOLD, MltHyoAtaITALIC, MltHyoAta文字色, MltHyoAta背景色, FONTSIZE / 3)
                 Syu = MltHyoAtaSyu
             Else
                 LB2.Text = (MltGoSuu - MltAtaSuu) & "本"
-                LabelStyle(LB2, MltHyoFleFONT, MltHyoFleBOLD, MltHyoFleITALIC, MltHyoFle文字色, MltHyoFle背景色, Size / 3)
+                LabelStyle(LB2, MltHyoFleFONT, MltHyoFleBOLD, MltHyoFleITALIC, MltHyoFle文字色, MltHyoFle背景色, FONTSIZE / 3)
                 Syu = MltHyoFleSyu
             End If
             ' 0 opaque in a frame, 1 transparent in a frame, else transparent with no frame.

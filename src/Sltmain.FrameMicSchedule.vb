@@ -290,16 +290,16 @@ Partial Public Class Sltmain
     Private Sub StartRec()
         Dim ABPS As Integer
         Dim STR2 As String
-        Dim BAYTEperSEC As Integer
+        Dim BYTEperSEC As Integer
         ' E.g. 8 bits, 1 channel, 8000 Hz gives 8000 bytes per second and alignment 1.
         ' RealVoiceAnz reads each byte as one unsigned sample, so its analysis only fits 8-bit
         ' recordings.
-        BAYTEperSEC = BitperSample * Channels * SampleRate / 8
+        BYTEperSEC = BitperSample * Channels * SampleRate / 8
         ABPS = BitperSample * Channels / 8
 
         STR2 = "set file time format milliseconds channels " & CStr(Channels) & " "
         STR2 = STR2 & "samplespersec " & SampleRate & " "
-        STR2 = STR2 & "bytespersec " & BAYTEperSEC & " "
+        STR2 = STR2 & "bytespersec " & BYTEperSEC & " "
         STR2 = STR2 & "alignment " & ABPS & " "
         STR2 = STR2 & "bitspersample " & BitperSample
 
@@ -337,14 +337,14 @@ Partial Public Class Sltmain
         mciSendString(P2, P1, 0, 0)
     End Sub
     Private Function RealVoiceAnz() As Boolean
-        Dim TyuF As String
+        Dim WavFnm As String
         Dim DDF() As Byte
         Dim X As Integer
         Dim DDN As Long
         Dim DDF1() As Byte
-        ' This reads MK1.WAV in the application folder, not WaveFLnam, which EndRec saves to.
-        TyuF = My.Application.Info.DirectoryPath & "\MK1.WAV"
-        Dim FS As New System.IO.FileStream(TyuF, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+        ' This reads MK1.WAV in the application folder, the file that EndRec saves to (WaveFLnam).
+        WavFnm = My.Application.Info.DirectoryPath & "\MK1.WAV"
+        Dim FS As New System.IO.FileStream(WavFnm, System.IO.FileMode.Open, System.IO.FileAccess.Read)
         ReDim DDF(FS.Length - 1)
         DDN = DDF.Length()
         FS.Read(DDF, 0, DDF.Length)

@@ -607,13 +607,13 @@ BlockA:
             PicBack.Top = A_main.DrmPlaceY
         End If
 
-        Dim daikei As Integer
+        Dim WakuHan As Integer
         ' The frame width is rounded down to even, so it splits equally on each side. 7 becomes 6,
         ' with 3 per side.
-        daikei = Int(A_main.WakuW / 2)
-        A_main.WakuW = 2 * daikei
-        wkx1 = PicBack.Left - daikei
-        wky1 = PicBack.Top - daikei
+        WakuHan = Int(A_main.WakuW / 2)
+        A_main.WakuW = 2 * WakuHan
+        wkx1 = PicBack.Left - WakuHan
+        wky1 = PicBack.Top - WakuHan
         wkx2 = PicBack.Width + A_main.WakuW
         wky2 = PicBack.Height + A_main.WakuW
 
@@ -621,10 +621,10 @@ BlockA:
 
         BOTHYO("スタート")
         If A_main.KEY説明 = True And A_main.BackBtHyo = False Then
-            Dim LB3 As Single
+            Dim LB2FON As Single
             ' The help text is one fifth of the start button's font size.
-            LB3 = BOT1.Font.Size / 5
-            LB2.Font = New Font(LB2.Font.Name, LB3, LB2.Font.Style)
+            LB2FON = BOT1.Font.Size / 5
+            LB2.Font = New Font(LB2.Font.Name, LB2FON, LB2.Font.Style)
             LB2.ForeColor = ColorTranslator.FromWin32(CInt(A_main.見出文字色))
             If A_main.マウス使用 = True Then
                 LB2.Text = "マウスの左ボタンでスタート！"

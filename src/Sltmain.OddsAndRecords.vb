@@ -9,11 +9,11 @@ Partial Public Class Sltmain
 Private Sub 確率調整_R1()
 '*機能　全体の確率調整を行う。
 Dim SP, RN As Single, a As Integer
-Dim HR As Long  '127用
+Dim NowSec As Long  '127用
 
 
     ' This is seconds since midnight, for example 13:05:30 gives 47130.
-    HR = 3600 * Hour(Now) + 60 * Minute(Now) + Second(Now)
+    NowSec = 3600 * Hour(Now) + 60 * Minute(Now) + Second(Now)
 
 Dim KAKTYPE As Integer      '0ならデフォルト確率,1なら確率演出1,2なら確率演出2,3なら確率演出3
 Dim SpST1, SpST2, SpEN1, SpEN2 As Long        '特定時間中だった時の開始時間、終了時間を秒に変換したもの
@@ -30,7 +30,7 @@ Dim SpST1, SpST2, SpEN1, SpEN2 As Long        '特定時間中だった時の開
         SpEN1 = (Hour(ETime1) * 3600) + (Minute(ETime1) * 60) + Second(ETime1)
         ' Both ends are inclusive. A window whose start is later than its end never matches, so
         ' windows cannot span midnight.
-        If SpST1 <= HR And HR <= SpEN1 Then
+        If SpST1 <= NowSec And NowSec <= SpEN1 Then
             KAKTYPE = 2
         End If
     End If
@@ -40,7 +40,7 @@ Dim SpST1, SpST2, SpEN1, SpEN2 As Long        '特定時間中だった時の開
         'The Max-Time
         SpST2 = (Hour(STime2) * 3600) + (Minute(STime2) * 60) + Second(STime2)
         SpEN2 = (Hour(ETime2) * 3600) + (Minute(ETime2) * 60) + Second(ETime2)
-        If SpST2 <= HR And HR <= SpEN2 Then
+        If SpST2 <= NowSec And NowSec <= SpEN2 Then
             KAKTYPE = 3
         End If
     End If

@@ -17,7 +17,7 @@ Partial Public Class Sltmain
         Dim a1 As Long
         Dim KEKKA1 As Integer
         Dim i As Integer
-        Dim UU As Integer
+        Dim XSD As Integer
         Dim ReachAction As Boolean
         Dim ReachTyuf As Boolean                                 'リーチ中断フラグ
 
@@ -38,10 +38,10 @@ Partial Public Class Sltmain
             ' swing speeds up again from rest.
             DrmActLevel = 20                                     '減速初期値セット
             If ReachAction Then
-                UU = SD2
+                XSD = SD2
                 ReachAction = False
             Else
-                UU = KEKKA1
+                XSD = KEKKA1
                 ReachAction = True
             End If
             停止2 = timeGetTime                    'タイマー
@@ -51,7 +51,7 @@ Partial Public Class Sltmain
             ' this is the last swing.
             If 経過2 >= （リーチ時間 + 3） Then
                 ReachTyuf = True                                     'リーチ中断フラグ＝TRUE
-                UU = SD3
+                XSD = SD3
             End If
 
             Do
@@ -59,9 +59,9 @@ Partial Public Class Sltmain
                 If FcEnd Then Exit Sub
                 a1 = TMwaitMM(回転間隔3)
                 If DrmForw = 0 Then
-                    KyokuSabun = DrmSabun(NTop3, UU, 1)
+                    KyokuSabun = DrmSabun(NTop3, XSD, 1)
                 Else
-                    KyokuSabun = DrmSabun(NTop3, UU, 0)
+                    KyokuSabun = DrmSabun(NTop3, XSD, 0)
                 End If
                 Select Case DrmActLevel
                     Case 20     '加速中（第一速度まで）
@@ -73,7 +73,7 @@ Partial Public Class Sltmain
                             DrmActLevel = 21
                         End If
                     Case 21     '第一速度移動継続
-                        If (Math.Abs(NTop3 - Vdat(UU)) <= (2 * TopSpeed3)) And (Math.Abs(NTop3) > Vdat(UU)) Then
+                        If (Math.Abs(NTop3 - Vdat(XSD)) <= (2 * TopSpeed3)) And (Math.Abs(NTop3) > Vdat(XSD)) Then
                             DrmActLevel = 22
                         End If
                     Case 22     '２／３減速
@@ -119,10 +119,10 @@ Partial Public Class Sltmain
                             DrmActLevel = 28
                         End If
                     Case 28
-                        ' The stop needs exact equality with Vdat(UU), so the speed must already
+                        ' The stop needs exact equality with Vdat(XSD), so the speed must already
                         ' be 1 here. A larger step could jump past the target and keep the reel
                         ' turning.
-                        If NTop3 = Vdat(UU) Then
+                        If NTop3 = Vdat(XSD) Then
                             DrmActLevel = 29
                             NTopAdd3 = 0                               'ドラム停止初期化
                             a1 = TMwaitMM(200)                        'ウェイト(0.2)
@@ -158,7 +158,7 @@ Partial Public Class Sltmain
         Dim a1 As Long
         Dim KEKKA1 As Integer
         Dim i As Integer
-        Dim UU As Integer
+        Dim XSD As Integer
         Dim ReachAction As Boolean
         Dim ReachTyuf As Boolean                                 'リーチ中断フラグ
         Dim ReverseF As Boolean
@@ -179,24 +179,24 @@ Partial Public Class Sltmain
         Do
             DrmActLevel = 20                                     '減速初期値セット
             If ReachAction Then
-                UU = SD2
+                XSD = SD2
                 ReachAction = False
             Else
-                UU = KEKKA1
+                XSD = KEKKA1
                 ReachAction = True
             End If
             停止2 = timeGetTime                    'タイマー
             経過2 = (CDbl(停止2) - CDbl(開始2)) / 1000
             If 経過2 >= （リーチ時間 + 3） Then
                 ReachTyuf = True                                     'リーチ中断フラグ＝TRUE
-                UU = SD3
+                XSD = SD3
             End If
 
             Do
                 If FcEnd Then Exit Sub
                 a1 = TMwaitMM(回転間隔3)
-                If ReverseF = False Then KyokuSabun = DrmSabun(NTop3, UU, 1)
-                If ReverseF = True Then KyokuSabun = DrmSabun(NTop3, UU, 0)
+                If ReverseF = False Then KyokuSabun = DrmSabun(NTop3, XSD, 1)
+                If ReverseF = True Then KyokuSabun = DrmSabun(NTop3, XSD, 0)
                 Select Case DrmActLevel
                     Case 20     '加速中（第一速度まで）
                         If NTopAdd3 < (2 * TopSpeed3) Then
@@ -205,7 +205,7 @@ Partial Public Class Sltmain
                             DrmActLevel = 21
                         End If
                     Case 21     '第一速度移動継続
-                        If (Math.Abs(NTop3 - Vdat(UU)) <= (2 * TopSpeed3)) And (Math.Abs(NTop3) > Vdat(UU)) Then
+                        If (Math.Abs(NTop3 - Vdat(XSD)) <= (2 * TopSpeed3)) And (Math.Abs(NTop3) > Vdat(XSD)) Then
                             DrmActLevel = 22
                         End If
                     Case 22     '２／３減速
@@ -252,7 +252,7 @@ Partial Public Class Sltmain
                             DrmActLevel = 28
                         End If
                     Case 28
-                        If NTop3 = Vdat(UU) Then
+                        If NTop3 = Vdat(XSD) Then
                             DrmActLevel = 29
                             NTopAdd3 = 0                               'ドラム停止初期化
                             a1 = TMwaitMM(200)                        'ウェイト(0.2)

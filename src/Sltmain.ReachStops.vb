@@ -403,10 +403,10 @@ Partial Public Class Sltmain
         Dim SA3 As Long
 
         Dim WIN_NumR As Integer
-        Dim iAddFlg As Boolean
-        Dim n As Boolean
+        Dim ReachAction As Boolean
+        Dim ReachTyuf As Boolean
 
-        Dim iTmpB As Integer
+        Dim XSD As Integer
 
         Randomize()
 
@@ -421,32 +421,32 @@ Partial Public Class Sltmain
 
 
         If Rnd() < 0.5 Then
-            iAddFlg = True
+            ReachAction = True
         Else
-            iAddFlg = False
+            ReachAction = False
         End If
 
-        n = False
+        ReachTyuf = False
 
 ' Each pass alternates the target between PreSD3 and the random symbol. The coin toss above
 ' decides which one comes first.
 TOP_START:
         DrmActLevel = 20
 
-        If iAddFlg Then
-            iTmpB = PreSD3
-            iAddFlg = False
+        If ReachAction Then
+            XSD = PreSD3
+            ReachAction = False
         Else
-            iTmpB = WIN_NumR
-            iAddFlg = True
+            XSD = WIN_NumR
+            ReachAction = True
         End If
 
         停止2 = timeGetTime()
         経過2 = (CDbl(停止2) - CDbl(開始2)) / 1000
         ' Once リーチ時間 + 3 seconds have passed, this pass targets PreSD3 and is the last one.
         If 経過2 >= リーチ時間 + 3 Then
-            n = True
-            iTmpB = PreSD3
+            ReachTyuf = True
+            XSD = PreSD3
         End If
 
 
@@ -456,9 +456,9 @@ TOP_START:
 
             RET = TMwaitMM(回転間隔3)
             If DrmForw = 0 Then
-                SA3 = DrmSabun(NTop3, iTmpB, 0)
+                SA3 = DrmSabun(NTop3, XSD, 0)
             Else
-                SA3 = DrmSabun(NTop3, iTmpB, 1)
+                SA3 = DrmSabun(NTop3, XSD, 1)
             End If
 
             Select Case DrmActLevel
@@ -475,7 +475,7 @@ TOP_START:
                     ' Braking only begins once the reel is within 2 * TopSpeed3 of the target and
                     ' both conditions hold. This stops a fast reel from entering the distance
                     ' stages on the wrong lap.
-                    If Math.Abs(NTop3 - Vdat(iTmpB)) <= 2 * TopSpeed3 And Math.Abs(NTop3) > Vdat(iTmpB) Then
+                    If Math.Abs(NTop3 - Vdat(XSD)) <= 2 * TopSpeed3 And Math.Abs(NTop3) > Vdat(XSD) Then
 
                         DrmActLevel = 22
                     End If
@@ -528,7 +528,7 @@ TOP_START:
                     End If
 
                 Case 28
-                    If NTop3 = Vdat(iTmpB) Then 'ブレーキ（最初）
+                    If NTop3 = Vdat(XSD) Then 'ブレーキ（最初）
                         DrmActLevel = 29
                         NTopAdd3 = 0
                         RET = TMwaitMM(200)
@@ -561,7 +561,7 @@ TOP_START:
 
         ' On the final stop the reels already show PreSD3. Syncing NTop1, NTop2 and SD1 to SD3
         ' from the PreSD values makes DRM_Stop judge what is on screen.
-        If DrmActLevel = 29 And n = True Then
+        If DrmActLevel = 29 And ReachTyuf = True Then
 
             NTop1 = NTop3
             NTop2 = NTop3
@@ -579,7 +579,7 @@ TOP_START:
     Private Sub DRM_RCHSTP8()
 
         Dim RET As Long
-        Dim SA3 As Long
+        Dim SA1 As Long
 
         Randomize()
 
@@ -601,27 +601,27 @@ TOP_START:
 
             RET = TMwaitMM(回転間隔3)
             If DrmForw = 0 Then
-                SA3 = DrmSabun(NTop1, iSD3, 0)
+                SA1 = DrmSabun(NTop1, iSD3, 0)
             Else
-                SA3 = DrmSabun(NTop1, iSD3, 1)
+                SA1 = DrmSabun(NTop1, iSD3, 1)
             End If
 
             Select Case DrmActLevel
 
                 Case 20
-                    If SA3 < 100 Then '100
+                    If SA1 < 100 Then '100
                         NTopAdd1 = 3
                         DrmActLevel = 21
                     End If
 
                 Case 21
-                    If SA3 < 50 Then '50
+                    If SA1 < 50 Then '50
                         NTopAdd1 = 2
                         DrmActLevel = 22
                     End If
 
                 Case 22
-                    If SA3 < 20 Then
+                    If SA1 < 20 Then
                         NTopAdd1 = 1
                         DrmActLevel = 23
                     End If
@@ -925,9 +925,9 @@ TOP_START:
         Dim SA3 As Long
         Dim WinNum As Integer
 
-        Dim iAddFlg As Boolean
+        Dim ReachAction As Boolean
 
-        Dim n As Boolean
+        Dim ReachTyuf As Boolean
 
 
         Randomize()
@@ -940,31 +940,31 @@ TOP_START:
         If WinNum = 0 Then WinNum = Drm_suu
         If WinNum > Drm_suu Then WinNum = 1
 
-        iAddFlg = True
-        n = False
+        ReachAction = True
+        ReachTyuf = False
 TOP_START:
 
-        Dim iTmpB As Integer
+        Dim XSD As Integer
 
         DrmActLevel = 20
 
 
-        ' iAddFlg is never set back to True. So only the first pass targets SD2, and later passes
+        ' ReachAction is never set back to True. So only the first pass targets SD2, and later passes
         ' target WinNum until the time limit switches to SD3.
-        If iAddFlg Then
-            iTmpB = SD2
+        If ReachAction Then
+            XSD = SD2
 
-            iAddFlg = False
+            ReachAction = False
 
         Else
-            iTmpB = WinNum
+            XSD = WinNum
         End If
 
         停止2 = timeGetTime()
         経過2 = (CDbl(停止2) - CDbl(開始2)) / 1000
         If 経過2 >= リーチ時間 + 3 Then
-            n = True
-            iTmpB = SD3
+            ReachTyuf = True
+            XSD = SD3
         End If
 
         While True
@@ -973,9 +973,9 @@ TOP_START:
 
             RET = TMwaitMM(回転間隔3)
             If DrmForw = 0 Then
-                SA3 = DrmSabun(NTop3, iTmpB, 0)
+                SA3 = DrmSabun(NTop3, XSD, 0)
             Else
-                SA3 = DrmSabun(NTop3, iTmpB, 1)
+                SA3 = DrmSabun(NTop3, XSD, 1)
             End If
 
             Select Case DrmActLevel
@@ -989,7 +989,7 @@ TOP_START:
 
                 Case 21
 
-                    If Math.Abs(NTop3 - Vdat(iTmpB)) <= 2 * TopSpeed3 And Math.Abs(NTop3) > Vdat(iTmpB) Then
+                    If Math.Abs(NTop3 - Vdat(XSD)) <= 2 * TopSpeed3 And Math.Abs(NTop3) > Vdat(XSD) Then
                         DrmActLevel = 22
                     End If
 
@@ -1041,7 +1041,7 @@ TOP_START:
                     End If
 
                 Case 28
-                    If NTop3 = Vdat(iTmpB) Then
+                    If NTop3 = Vdat(XSD) Then
                         DrmActLevel = 29
                         NTopAdd3 = 0
                         RET = TMwaitMM(200)
@@ -1070,7 +1070,7 @@ TOP_START:
 
         ' Every pass leaves the loop at stage 29. Only a pass started after the time limit leaves
         ' the routine; any other pass spins again.
-        If DrmActLevel = 29 And n = True Then
+        If DrmActLevel = 29 And ReachTyuf = True Then
             Exit Sub
         End If
 

@@ -322,7 +322,7 @@ Public Class DrawingTests
                 Dim m As New Sltmain()
                 m.Show()
                 ' A reel that never stops is ended after a minute, so the result is missing.
-                Using dog As New Threading.Timer(Sub(o) GetType(Sltmain).GetField("FcEnd", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(m, True), Nothing, 60000, -1)
+                Using watchdog As New Threading.Timer(Sub(o) GetType(Sltmain).GetField("FcEnd", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(m, True), Nothing, 60000, Threading.Timeout.Infinite)
                     Key(m, Keys.Return)
                 End Using
                 m.Close()
