@@ -475,8 +475,7 @@ Module A_main
 
 ErrorClrLog:               'エラー処理
         FileClose(FLNO)       'クローズする
-        Dim rncd As Int64
-        rncd = MsgBox("ﾛｸﾞのｸﾘｱができません！", vbExclamation Or vbOKOnly, "log clear")
+        MsgBox("ﾛｸﾞのｸﾘｱができません！", vbExclamation Or vbOKOnly, "log clear")
     End Sub
 
     '----------------------------------------------------------------

@@ -48,7 +48,6 @@ Public Class S_sp4
         ' Keep the preview at the screen's aspect ratio. For example, a 1920×1080 screen and a
         ' width of 320 give a height of 180. PIC2's designer height of 170 is replaced the same
         ' way.
-        Dim GAMSIZ1 As Long = Int(GAM_W / 16 + GAM_W / 4)
         PIC1.Height = PIC1.Width * GAM_H / GAM_W
         PIC2.Height = PIC2.Width * GAM_H / GAM_W
         ' Puts LB9 one twelfth of the preview height above its bottom edge, 15 px for a height of

@@ -74,9 +74,7 @@ Public Class S_sp5
     End Sub
 
     Private Sub Gamen_Set()
-        Dim GamenWidth As Long
 
-        GamenWidth = Int(A_main.GAM_W / 16 + A_main.GAM_W / 4)
         ' Keeps the preview at the screen aspect ratio, e.g. width 320 with 1920×1080 gives height
         ' 180.
         PIC1.Height = PIC1.Width * A_main.GAM_H / A_main.GAM_W

@@ -114,7 +114,6 @@ ErrFinish:
     Private Sub OutDatInit()
         Dim iEDFN As Integer
         Dim p1 As OTDATA
-        Dim lngItiDate As Long
         p1 = New OTDATA()
         iEDFN = FreeFile()
         Try
@@ -140,7 +139,7 @@ ErrFinish:
             p1.DORB = "0"                '修復表示
             FilePut(iEDFN, p1, 1)
         Catch ex As Exception
-            lngItiDate = MsgBox("外部データの書き込みエラー", vbExclamation, "エラー")
+            MsgBox("外部データの書き込みエラー", vbExclamation, "エラー")
         End Try
         FileClose(iEDFN)
     End Sub

@@ -46,7 +46,6 @@ Public Class Sltmenu
         Dim H_load As Object
         Dim WF_load As Object
         Dim D_load As String
-        Dim StartSW As Boolean
         Dim CGam As Image
         Dim WE As Exception
         Dim KanSet As Long
@@ -69,7 +68,7 @@ Public Class Sltmenu
             ' D_load names the current step so the catch below can show where loading failed.
             D_load = "VOLUME設定-2"
 
-            StartSW = VolSet()
+            VolSet()
 
             DrmSizeCHG = False      ' ドラムサイズフラグ
             ' The "hh" format gives a 12-hour clock, so 15:04:05 shows as <03:04:05>.
@@ -472,14 +471,13 @@ Public Class Sltmenu
 
     Private Sub MN401_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MN401.Click
         Dim F_Nam As String
-        Dim WX As Object
 
         F_Nam = My.Application.Info.DirectoryPath & "\slthlp5.pdf"
 
         On Error GoTo XX1
         ' The empty "" is the window title argument of start. Without it, the quoted file path
         ' would be taken as the title.
-        WX = Shell(Environ("ComSpec") & " /c start """" """ & F_Nam & """", AppWinStyle.MinimizedFocus, False)
+        Shell(Environ("ComSpec") & " /c start """" """ & F_Nam & """", AppWinStyle.MinimizedFocus, False)
         Exit Sub
 XX1:    MsgBox("ヘルプファイルが見つかりません！")
     End Sub

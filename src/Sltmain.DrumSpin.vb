@@ -103,8 +103,7 @@ Partial Public Class Sltmain
         Dim rtn As Long
 
         If DisPlayMode = 2 Then
-            Dim mt As Boolean
-            mt = CHECK_END_2("終了チェック")
+            CHECK_END_2("終了チェック")
         Else
             If CHECK_END("終了チェック") Then
                 Me.Close()
@@ -336,8 +335,7 @@ Partial Public Class Sltmain
 
 ' Any error here ends the whole program after the message, not just this draw.
 JUMONDAT_ERR:
-        Dim Msg As Long
-        Msg = MsgBox("ドラムデータ異常です。" & vbCrLf & _
+        MsgBox("ドラムデータ異常です。" & vbCrLf & _
                        "ドラムデータを再登録してください。", vbExclamation)
         End
     End Sub
@@ -346,8 +344,6 @@ JUMONDAT_ERR:
         Dim ND1 As Long
         Dim ND2 As Long
         Dim ND3 As Long
-        Dim rtn As Boolean
-        Dim rtn2 As Long
 
         Call SndGO(0)   'REWサウンドスタート
 
@@ -363,7 +359,7 @@ JUMONDAT_ERR:
             End If
 
             ' All speeds are pixels per tick, so 回転間隔1 scales the whole spin speed.
-            rtn2 = TMwaitMM(回転間隔1) '回転間隔分待ち
+            TMwaitMM(回転間隔1) '回転間隔分待ち
             If DrmForw = 0 Then
                 ND1 = DrmSabun(NTop1, SD1, 0)
                 ND2 = DrmSabun(NTop2, SD2, 0)
@@ -749,7 +745,6 @@ JUMONDAT_ERR:
 
     Private Sub DRM_RCHSTP1()
         Dim ND As Long
-        Dim rtn2 As Long
 
         ' Level numbers here belong to this routine and reuse DrmMovAct's values with different
         ' meanings.
@@ -761,7 +756,7 @@ JUMONDAT_ERR:
             End If
 
             ' 回転間隔3 sets the tick length during the reach, separate from the normal spin interval.
-            rtn2 = TMwaitMM(回転間隔3) '回転間隔分待ち
+            TMwaitMM(回転間隔3) '回転間隔分待ち
             If DrmForw = 0 Then
                 ND = DrmSabun(NTop3, SD3, 0)
             Else

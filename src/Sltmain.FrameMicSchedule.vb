@@ -98,7 +98,6 @@ Partial Public Class Sltmain
 
     End Sub
     Private Sub Waku_GO(ByVal NM As Integer)
-        Dim X As Integer
         If WakuUse = False Then Exit Sub
         WakuFLG = NM
 
@@ -131,7 +130,7 @@ Partial Public Class Sltmain
         Dim NW1 As Long
         Dim CAL As Long
         NW1 = N1 - HeSig / 4
-        If NW1 < CLng(-HeGK) Then NW1 = NW1 + HeGK
+        If NW1 < -HeGK Then NW1 = NW1 + HeGK
 
         If FL1 = 0 Then
             'NEXT
@@ -204,7 +203,6 @@ Partial Public Class Sltmain
 
     End Sub
     Private Sub SndTmr_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SndTmr.Tick
-        Dim RTNCD As Long
         Dim P1 As String
         Dim P2 As String
         If MkuActive = False Then Exit Sub
@@ -281,7 +279,7 @@ Partial Public Class Sltmain
         End If
         If FcEnd = True Then
             SndTmr.Enabled = False
-            RTNCD = MsgBox("マイクが機能していません！", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "マイクの異常")
+            MsgBox("マイクが機能していません！", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "マイクの異常")
             Me.Close()
         End If
         Exit Sub
@@ -425,11 +423,9 @@ Partial Public Class Sltmain
 
     End Function
     Private Sub MaikuGRFHYO(ByVal NM As Integer)
-        Dim npX As Single
         Dim ndX As Single
         Dim dax As Single
         Dim ndw As Single
-        Dim npW As Single
         Dim npH As Single
         Dim GRFLL1 As Graphics
 
@@ -438,7 +434,6 @@ Partial Public Class Sltmain
         ' Lamp diameter is GAM_H/30, e.g. 20 px for GAM_H 600. The right lamp sits 10 px from
         ' GAM_W, mirroring the left one.
         npH = GAM_H / 60
-        npW = 0.5 * npH + GAM_H / 60
         ndw = 2 * npH
         dax = GAM_W
         ndX = dax - ndw - 10
@@ -502,7 +497,6 @@ Partial Public Class Sltmain
         GRFLL1.Dispose()
     End Sub
     Private Sub Sltmain_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
-        Dim RTNCD As Long
 
         ' While external data decides the start, start-lock and start clicks are skipped and only
         ' the stop stages below are handled.
@@ -597,7 +591,7 @@ splsm:
                 Else
                     MltGoSuu = 1
                 End If
-                RTNCD = LBSTOCKHYO(MltGoSuu)
+                LBSTOCKHYO(MltGoSuu)
             End If
         End If
         If MltKey = 1 Then
@@ -622,7 +616,7 @@ splsm:
                 Else
                     MltGoSuu = 1
                 End If
-                RTNCD = LBSTOCKHYO(MltGoSuu)
+                LBSTOCKHYO(MltGoSuu)
             End If
         End If
 
@@ -630,9 +624,7 @@ splsm:
 
     Private Sub OutTmr_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutTmr.Tick
         Dim FLHND As Integer
-        Dim RTNCD As Long
         Dim REC1 As OTDATA
-        Dim TSIZE As Long
 
         FLHND = FreeFile() ' NEXT
         ' 外部データの取得
@@ -642,7 +634,6 @@ splsm:
 
             FileClose(FLHND)
             FileOpen(FLHND, OutFlName, OpenMode.Random, OpenAccess.Read, OpenShare.Shared, Len(REC1))
-            TSIZE = LOF(FLHND) / Len(REC1)
             FileGet(FLHND, REC1, 1)
 
             OtFlg = REC1.DOR1
@@ -669,7 +660,7 @@ splsm:
             ' since the timer stays enabled.
             If SltHyo_Tk.Visible = True Then
                 SltHyo_Tk.Dispose()
-                RTNCD = TMwaitMM(2000)
+                TMwaitMM(2000)
                 Exit Sub
             End If
 
@@ -707,7 +698,7 @@ splsm:
         Catch ex As Exception
 
             FileClose(FLHND)
-            RTNCD = MsgBox("外部データの読み込みエラー", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "エラー")
+            MsgBox("外部データの読み込みエラー", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "エラー")
             OutTmr.Enabled = False
             Err.Clear()
         End Try
@@ -718,7 +709,6 @@ splsm:
     Private Sub OutDatWrite()
 
         Dim FLHND As Integer
-        Dim RTNCD As Long
         Dim REC1 As OTDATA
         REC1 = New OTDATA
         FLHND = FreeFile() ' NEXT
@@ -762,7 +752,7 @@ splsm:
         Catch ex As Exception
 
             FileClose(FLHND)
-            RTNCD = MsgBox("外部データの書き込みエラー", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "エラー")
+            MsgBox("外部データの書き込みエラー", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "エラー")
         End Try
         Exit Sub
 

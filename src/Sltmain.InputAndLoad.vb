@@ -281,8 +281,7 @@ BlockA:
                 Else
                     A_main.MltGoSuu = 1
                 End If
-                Dim hr As Long
-                hr = LBSTOCKHYO(A_main.MltGoSuu)
+                LBSTOCKHYO(A_main.MltGoSuu)
             End If
         End If
         If A_main.MltKey = 1 Then
@@ -302,8 +301,7 @@ BlockA:
                 Else
                     A_main.MltGoSuu = 1
                 End If
-                Dim hr As Long
-                hr = LBSTOCKHYO(A_main.MltGoSuu)
+                LBSTOCKHYO(A_main.MltGoSuu)
             End If
         End If
     End Sub
@@ -314,13 +312,12 @@ BlockA:
         SetAll_MouseDown(Me)
         Me.DoubleBuffered = True
 
-        Dim ret2 As Long
         Dim PicName As String
         Dim I As Integer
-        ret2 = A_main.ShowCursor(-1)
-        ret2 = A_main.ShowCursor(0)
+        A_main.ShowCursor(-1)
+        A_main.ShowCursor(0)
         If A_main.マウス使用 = False Then
-            ret2 = A_main.ShowCursor(0)
+            A_main.ShowCursor(0)
         End If
         Try
             For I = 0 To 2
@@ -374,27 +371,27 @@ BlockA:
                 ' Dir$ returns the bare file name when the file exists. A missing file only sets
                 ' FcEnd, and loading goes on with drmwork.bmp on every drum (GamenSet_BOX).
                 If Dir$(My.Application.Info.DirectoryPath & "\drmwork2.bmp") <> "drmwork2.bmp" Then
-                    ret2 = MsgBox("ドラム中の画像がセットされていません！", MsgBoxStyle.Critical)
+                    MsgBox("ドラム中の画像がセットされていません！", MsgBoxStyle.Critical)
                     FcEnd = True
                 End If
                 If Dir$(My.Application.Info.DirectoryPath & "\drmwork3.bmp") <> "drmwork3.bmp" Then
-                    ret2 = MsgBox("ドラム右の画像がセットされていません！", MsgBoxStyle.Critical)
+                    MsgBox("ドラム右の画像がセットされていません！", MsgBoxStyle.Critical)
                     FcEnd = True
                 End If
                 ' Each extra drum image that is there must match drmwork.bmp in byte size.
                 If Dir$(My.Application.Info.DirectoryPath & "\drmwork2.bmp") = "drmwork2.bmp" AndAlso FileLen(My.Application.Info.DirectoryPath & "\drmwork2.bmp") <> W_L Then
-                    ret2 = MsgBox("ドラム中の画像が不正です！", MsgBoxStyle.Critical)
+                    MsgBox("ドラム中の画像が不正です！", MsgBoxStyle.Critical)
                     FcEnd = True
                 End If
                 If Dir$(My.Application.Info.DirectoryPath & "\drmwork3.bmp") = "drmwork3.bmp" AndAlso FileLen(My.Application.Info.DirectoryPath & "\drmwork3.bmp") <> W_L Then
-                    ret2 = MsgBox("ドラム右の画像が不正です！", MsgBoxStyle.Critical)
+                    MsgBox("ドラム右の画像が不正です！", MsgBoxStyle.Critical)
                     FcEnd = True
                 End If
             End If
 
             ' End stops the process at once, without Close or form events.
             If A_main.残本数 <= 0 Then
-                ret2 = MsgBox("残り本数がありません。" & vbCrLf & "データをクリアしてください！" & vbCrLf & "ソフトを終了します。", MsgBoxStyle.Exclamation)
+                MsgBox("残り本数がありません。" & vbCrLf & "データをクリアしてください！" & vbCrLf & "ソフトを終了します。", MsgBoxStyle.Exclamation)
                 End     'ALL END HERE!!
             End If
 
@@ -405,7 +402,7 @@ BlockA:
 
             ' Display mode turns off OutOpx first, so the OutOpx block below cannot also run.
             If A_main.DisPlayMode >= 1 Then ' DISPLAY TIMER
-                ret2 = MsgBox("ディスプレイモードで実行します！" & vbCrLf & "(自動スロット)", MsgBoxStyle.Information)
+                MsgBox("ディスプレイモードで実行します！" & vbCrLf & "(自動スロット)", MsgBoxStyle.Information)
                 DispTmr.Enabled = True
                 A_main.OutOpx = False
                 A_main.TkGamUse = False     'NOT USE
@@ -528,8 +525,8 @@ BlockA:
             LB1.Font = New Font(A_main.見出FONT, LB1.Font.Size, LB1.Font.Style Or FontStyle.Italic)
         Else
         End If
-        LB1.ForeColor = ColorTranslator.FromWin32(CInt(A_main.見出文字色))
-        LB1.BackColor = ColorTranslator.FromWin32(CInt(A_main.見出背景色))
+        LB1.ForeColor = ColorTranslator.FromWin32(A_main.見出文字色)
+        LB1.BackColor = ColorTranslator.FromWin32(A_main.見出背景色)
         ' AutoSize is on only to measure the text height. The label is then fixed to 22/24 of the
         ' width.
         LB1.AutoSize = True
@@ -559,8 +556,8 @@ BlockA:
             BOT1.Font = New Font(A_main.SBFONT, LBFON, BOT1.Font.Style Or FontStyle.Italic)
         Else
         End If
-        BOT1.ForeColor = ColorTranslator.FromWin32(CInt(A_main.スタート文字色))
-        BOT1.BackColor = ColorTranslator.FromWin32(CInt(A_main.スタート背景色))
+        BOT1.ForeColor = ColorTranslator.FromWin32(A_main.スタート文字色)
+        BOT1.BackColor = ColorTranslator.FromWin32(A_main.スタート背景色)
 
         BOT2.Top = WKZ
         BOT2.Left = LB1.Left
@@ -590,8 +587,7 @@ BlockA:
         End Select
         If A_main.MltStartSet = 3 Then
             BOT2.Visible = True
-            Dim hr As Long
-            hr = LBSTOCKHYO(1)
+            LBSTOCKHYO(1)
         Else
             BOT2.Visible = False
         End If
@@ -617,7 +613,7 @@ BlockA:
         wkx2 = PicBack.Width + A_main.WakuW
         wky2 = PicBack.Height + A_main.WakuW
 
-        Me.BackColor = ColorTranslator.FromWin32(CInt(A_main.抽選背景色))
+        Me.BackColor = ColorTranslator.FromWin32(A_main.抽選背景色)
 
         BOTHYO("スタート")
         If A_main.KEY説明 = True And A_main.BackBtHyo = False Then
@@ -625,7 +621,7 @@ BlockA:
             ' The help text is one fifth of the start button's font size.
             LB2FON = BOT1.Font.Size / 5
             LB2.Font = New Font(LB2.Font.Name, LB2FON, LB2.Font.Style)
-            LB2.ForeColor = ColorTranslator.FromWin32(CInt(A_main.見出文字色))
+            LB2.ForeColor = ColorTranslator.FromWin32(A_main.見出文字色)
             If A_main.マウス使用 = True Then
                 LB2.Text = "マウスの左ボタンでスタート！"
             Else
@@ -653,7 +649,7 @@ BlockA:
         Select Case A_main.BackMiSyu
             Case 0
                 LB1.BorderStyle = BorderStyle.Fixed3D
-                LB1.BackColor = ColorTranslator.FromWin32(CInt(A_main.見出背景色))
+                LB1.BackColor = ColorTranslator.FromWin32(A_main.見出背景色)
             Case 1
                 LB1.BorderStyle = BorderStyle.Fixed3D
                 LB1.BackColor = Color.Transparent
@@ -665,7 +661,7 @@ BlockA:
         Select Case A_main.BackBtSyu
             Case 0
                 BOT1.BorderStyle = BorderStyle.Fixed3D
-                BOT1.BackColor = ColorTranslator.FromWin32(CInt(A_main.スタート背景色))
+                BOT1.BackColor = ColorTranslator.FromWin32(A_main.スタート背景色)
             Case 1
                 BOT1.BorderStyle = BorderStyle.Fixed3D
                 BOT1.BackColor = Color.Transparent

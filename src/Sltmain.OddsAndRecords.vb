@@ -160,8 +160,7 @@ Dim SpST1, SpST2, SpEN1, SpEN2 As Long        '特定時間中だった時の開
             If a = -1 Then
                 ' The loop ended without Exit For, so no tier has stock. SDnum and SD1 to SD3 keep
                 ' their previous values.
-                Dim dmyd As Long
-                dmyd = MsgBox("残り本数がなくなりました。処理を終了します。", MsgBoxStyle.Information, "終了")
+                MsgBox("残り本数がなくなりました。処理を終了します。", MsgBoxStyle.Information, "終了")
                 Me.Close()
                 FcEnd = True
                 Exit Sub
@@ -478,9 +477,8 @@ Dim FLNO As Integer
 
 ErrorTrap:
     FileClose(FLNO)
-    Dim DMY1 As Long
     ' End stops the whole application after the message.
-    DMY1 = MsgBox("データが不正です。(KAKURND1)", 48 + 0, "FileWrite")
+    MsgBox("データが不正です。(KAKURND1)", 48 + 0, "FileWrite")
     End
 End Sub
 #End Region
@@ -547,8 +545,7 @@ Dim FLNO As Integer
 
 ErrorTrap:
     FileClose(FLNO)
-    Dim DMY1 As Long
-    DMY1 = MsgBox("データが不正です。(KAKURND1)", 48 + 0, "FileRead")
+    MsgBox("データが不正です。(KAKURND1)", 48 + 0, "FileRead")
     End
 End Sub
 #End Region
@@ -596,9 +593,8 @@ Dim RT As RTDATA
 
     Catch ex As Exception
         FileClose(FLNO)
-        Dim d As Long
 
-        d = MsgBox("ﾛｸﾞﾌｧｨﾙ保存時にｴﾗｰがでました！", MsgBoxStyle.Critical, "保存時のｴﾗｰ")
+        MsgBox("ﾛｸﾞﾌｧｨﾙ保存時にｴﾗｰがでました！", MsgBoxStyle.Critical, "保存時のｴﾗｰ")
         Err.Clear()
     End Try
 
@@ -659,8 +655,7 @@ Dim WT As Boolean
 
     Catch ex As Exception
         FileClose(FLNO)
-        Dim d As Long
-        d = MsgBox("ﾛｸﾞﾌｧｨﾙ保存時にｴﾗｰがでました！(複数抽選)", MsgBoxStyle.Critical, "保存時のｴﾗｰ")
+        MsgBox("ﾛｸﾞﾌｧｨﾙ保存時にｴﾗｰがでました！(複数抽選)", MsgBoxStyle.Critical, "保存時のｴﾗｰ")
         Err.Clear()
     End Try
 

@@ -14,9 +14,7 @@ Partial Public Class Sltmain
     Private Sub DRM_RCHSTP5()
 
         Dim KyokuSabun As Long
-        Dim a1 As Long
         Dim KEKKA1 As Integer
-        Dim i As Integer
         Dim XSD As Integer
         Dim ReachAction As Boolean
         Dim ReachTyuf As Boolean                                 'リーチ中断フラグ
@@ -57,7 +55,7 @@ Partial Public Class Sltmain
             Do
                 ' Checked first on every tick so a close request ends the spin within one tick.
                 If FcEnd Then Exit Sub
-                a1 = TMwaitMM(回転間隔3)
+                TMwaitMM(回転間隔3)
                 If DrmForw = 0 Then
                     KyokuSabun = DrmSabun(NTop3, XSD, 1)
                 Else
@@ -125,7 +123,7 @@ Partial Public Class Sltmain
                         If NTop3 = Vdat(XSD) Then
                             DrmActLevel = 29
                             NTopAdd3 = 0                               'ドラム停止初期化
-                            a1 = TMwaitMM(200)                        'ウェイト(0.2)
+                            TMwaitMM(200)                        'ウェイト(0.2)
                         End If
                 End Select
                 If DrmForw = 0 Then
@@ -155,9 +153,7 @@ Partial Public Class Sltmain
     Private Sub DRM_RCHSTP6()
 
         Dim KyokuSabun As Long
-        Dim a1 As Long
         Dim KEKKA1 As Integer
-        Dim i As Integer
         Dim XSD As Integer
         Dim ReachAction As Boolean
         Dim ReachTyuf As Boolean                                 'リーチ中断フラグ
@@ -194,7 +190,7 @@ Partial Public Class Sltmain
 
             Do
                 If FcEnd Then Exit Sub
-                a1 = TMwaitMM(回転間隔3)
+                TMwaitMM(回転間隔3)
                 If ReverseF = False Then KyokuSabun = DrmSabun(NTop3, XSD, 1)
                 If ReverseF = True Then KyokuSabun = DrmSabun(NTop3, XSD, 0)
                 Select Case DrmActLevel
@@ -255,7 +251,7 @@ Partial Public Class Sltmain
                         If NTop3 = Vdat(XSD) Then
                             DrmActLevel = 29
                             NTopAdd3 = 0                               'ドラム停止初期化
-                            a1 = TMwaitMM(200)                        'ウェイト(0.2)
+                            TMwaitMM(200)                        'ウェイト(0.2)
                         End If
                 End Select
                 If ReverseF = False Then
@@ -476,8 +472,7 @@ Partial Public Class Sltmain
                 Me.Close()
             Else
                 Beep()
-                Dim res As Long
-                res = MsgBox("残り本数がなくなりました！" & vbCrLf & "処理を終了します。", vbInformation, "終了")
+                MsgBox("残り本数がなくなりました！" & vbCrLf & "処理を終了します。", vbInformation, "終了")
                 Me.Close()
             End If
             JK = True                   '最後当たり有り
@@ -510,7 +505,6 @@ Partial Public Class Sltmain
     Private Function CHECK_MLT(ByVal DM As String) As Boolean
 
         Dim JK As Boolean
-        Dim KT As Long
         Dim ATA As Long
         ATA = 0
         Dim i As Integer
@@ -522,7 +516,7 @@ Partial Public Class Sltmain
         ' leaves 3, so MltGoSuu = 5 returns True.
         If MltGoSuu > ZENSUU - (KAK_OUT2 + ATA) Then
             DispTmr.Enabled = False
-            KT = MsgBox("複数抽選をするための残り本数が足りません！", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "制限")
+            MsgBox("複数抽選をするための残り本数が足りません！", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "制限")
             JK = True                                            '複数抽選数NG
         End If
         Return JK
@@ -534,7 +528,6 @@ Partial Public Class Sltmain
 
         Dim P As Single
         Dim X As Single
-        Dim KT As Long
         Dim time As Long
         ' Seconds since midnight. The window checks below compare this value inclusively.
         time = (3600 * Hour(Now) + 60 * Minute(Now) + Second(Now))
@@ -746,7 +739,7 @@ Partial Public Class Sltmain
                 Next j
                 ' No stock is left anywhere. FcEnd lets running reel loops exit after the close.
                 If AtariF = False Then
-                    KT = MsgBox("残り本数がなくなりました。処理を終了します。", vbInformation, "終了")
+                    MsgBox("残り本数がなくなりました。処理を終了します。", vbInformation, "終了")
                     Me.Close()
                     FcEnd = True
                     Exit Sub

@@ -7,7 +7,6 @@ Partial Public Class Sltmain
 
 
     Private Sub DRM_Stop()
-        Dim RET As Long
 
         ' When FcEnd is set, the draw result is not shown, logged or reset.
         If FcEnd Then Exit Sub
@@ -32,11 +31,11 @@ Partial Public Class Sltmain
                 SndGO(4)
             End If
 
-            RET = TMwaitMM(1000 * アタリ静止時間)
+            TMwaitMM(1000 * アタリ静止時間)
 
             Waku_STP()
 
-            RET = TMwaitMM(100)
+            TMwaitMM(100)
             If アタリ表示 Then
                 SltHyo.ShowDialog()
             End If
@@ -45,7 +44,7 @@ Partial Public Class Sltmain
 
             Waku_STP()
 
-            RET = TMwaitMM(1000 * ハズレ静止時間)
+            TMwaitMM(1000 * ハズレ静止時間)
 
             ' WIN_NO is set before the dialog so SltHyo can read it. It is set again below so it
             ' also holds when no dialog is shown.
@@ -120,7 +119,6 @@ Partial Public Class Sltmain
 
     Private Sub DRM_RCHSTP2()
 
-        Dim RET As Long
         Dim SA3 As Long
 
         Dim n As Long
@@ -133,7 +131,7 @@ Partial Public Class Sltmain
             ' only way out of the loop.
             If FcEnd Then Exit Sub
 
-            RET = TMwaitMM(回転間隔3)
+            TMwaitMM(回転間隔3)
             If DrmForw = 0 Then
                 SA3 = DrmSabun(NTop3, SD3, 0)
             Else
@@ -215,7 +213,7 @@ Partial Public Class Sltmain
                     ' a larger step could jump over Vdat and never hit it.
                     If NTop3 = Vdat(SD3) Then
                         DrmActLevel = 27
-                        RET = TMwaitMM(200)
+                        TMwaitMM(200)
                     End If
 
                 ' Stage 26 leaves the step at 1, so the reel keeps creeping past the target. Here
@@ -273,7 +271,6 @@ Partial Public Class Sltmain
 
     Private Sub DRM_RCHSTP2A()
 
-        Dim RET As Long
         Dim SA3 As Long
         Dim XSD As Integer
 
@@ -287,7 +284,7 @@ Partial Public Class Sltmain
 
             If FcEnd Then Exit Sub
 
-            RET = TMwaitMM(回転間隔3)
+            TMwaitMM(回転間隔3)
             If DrmForw = 0 Then
                 SA3 = DrmSabun(NTop3, XSD, 0)
             Else
@@ -353,7 +350,7 @@ Partial Public Class Sltmain
                     ' creeps on at a step of 3.
                     If NTop3 = Vdat(XSD) Then 'ブレーキ（最初）
                         DrmActLevel = 27
-                        RET = TMwaitMM(200)
+                        TMwaitMM(200)
                         XSD = SD3
                         NTopAdd3 = 3
                     End If
@@ -399,7 +396,6 @@ Partial Public Class Sltmain
 
     Private Sub DRM_RCHSTP7()
 
-        Dim RET As Long
         Dim SA3 As Long
 
         Dim WIN_NumR As Integer
@@ -454,7 +450,7 @@ TOP_START:
 
             If FcEnd Then Exit Sub
 
-            RET = TMwaitMM(回転間隔3)
+            TMwaitMM(回転間隔3)
             If DrmForw = 0 Then
                 SA3 = DrmSabun(NTop3, XSD, 0)
             Else
@@ -531,7 +527,7 @@ TOP_START:
                     If NTop3 = Vdat(XSD) Then 'ブレーキ（最初）
                         DrmActLevel = 29
                         NTopAdd3 = 0
-                        RET = TMwaitMM(200)
+                        TMwaitMM(200)
                     End If
 
             End Select
@@ -578,14 +574,13 @@ TOP_START:
 
     Private Sub DRM_RCHSTP8()
 
-        Dim RET As Long
         Dim SA1 As Long
 
         Randomize()
 
         ' The frame is stopped, then restarted in mode 1 after a wait, before reels 0 and 1 move.
         Waku_STP()
-        RET = TMwaitMM(1000)
+        TMwaitMM(1000)
         Waku_GO(1)
 
         DrmActLevel = 20
@@ -599,7 +594,7 @@ TOP_START:
 
             If FcEnd Then Exit Sub
 
-            RET = TMwaitMM(回転間隔3)
+            TMwaitMM(回転間隔3)
             If DrmForw = 0 Then
                 SA1 = DrmSabun(NTop1, iSD3, 0)
             Else
@@ -630,7 +625,7 @@ TOP_START:
                     If NTop1 = Vdat(iSD3) Then
                         DrmActLevel = 24
                         NTopAdd1 = 0
-                        RET = TMwaitMM(200)
+                        TMwaitMM(200)
                     End If
 
             End Select
@@ -668,7 +663,6 @@ TOP_START:
 
     Private Sub DRM_RCHSTP3()
 
-        Dim RET As Long
         Dim SA3 As Long
 
         Dim XSD As Integer
@@ -681,7 +675,7 @@ TOP_START:
 
             If FcEnd Then Exit Sub
 
-            RET = TMwaitMM(回転間隔3)
+            TMwaitMM(回転間隔3)
             If DrmForw = 0 Then
                 SA3 = DrmSabun(NTop3, XSD, 0)
             Else
@@ -744,7 +738,7 @@ TOP_START:
                 Case 26
                     If NTop3 = Vdat(XSD) Then 'ブレーキ（最初)
                         DrmActLevel = 27
-                        RET = TMwaitMM(200)
+                        TMwaitMM(200)
 
                         ' The follow-up target is the neighbouring symbol in the direction of
                         ' travel: SD2 + 1 for DrmForw 0, otherwise SD2 - 1. It wraps within 1 to
@@ -810,7 +804,6 @@ TOP_START:
 
     Private Sub DRM_RCHSTP4PRE()
 
-        Dim RET As Long
         Dim SA3 As Long
 
         DrmActLevel = 50
@@ -842,7 +835,7 @@ TOP_START:
 
             If FcEnd Then Exit Sub
 
-            RET = TMwaitMM(回転間隔3)
+            TMwaitMM(回転間隔3)
             If DrmForw = 0 Then
                 SA3 = DrmSabun(NTop3, WinNum, 0)
             Else
@@ -914,14 +907,13 @@ TOP_START:
 
         ' Only StopPT 15 adds the pause after stopping.
         If StopPT = 15 Then
-            RET = TMwaitMM(200)
+            TMwaitMM(200)
         End If
 
     End Sub
 
     Private Sub DRM_RCHSTP4()
 
-        Dim RET As Long
         Dim SA3 As Long
         Dim WinNum As Integer
 
@@ -971,7 +963,7 @@ TOP_START:
 
             If FcEnd Then Exit Sub
 
-            RET = TMwaitMM(回転間隔3)
+            TMwaitMM(回転間隔3)
             If DrmForw = 0 Then
                 SA3 = DrmSabun(NTop3, XSD, 0)
             Else
@@ -1044,7 +1036,7 @@ TOP_START:
                     If NTop3 = Vdat(XSD) Then
                         DrmActLevel = 29
                         NTopAdd3 = 0
-                        RET = TMwaitMM(200)
+                        TMwaitMM(200)
                     End If
 
             End Select

@@ -267,7 +267,7 @@ Partial Public Class Sltmain
     ''' </summary>
     Public Property SampleRate As Integer = 8000
     Public Property BitperSample As Integer = 8
-    Public Property Channels As Short = CShort(1)
+    Public Property Channels As Short = 1
 
     Private frgCtrl As Boolean
     Private TmCnt As Integer
