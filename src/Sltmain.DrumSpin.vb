@@ -352,7 +352,7 @@ JUMONDAT_ERR:
         DrmActLevel = 1
         NextDrmMovCnt = 0
 
-        Do While 1
+        Do While True
             ' Checked every tick so closing the form ends the spin loop.
             If FcEnd Then
                 Exit Do
@@ -750,7 +750,7 @@ JUMONDAT_ERR:
         ' meanings.
         DrmActLevel = 19
 
-        Do While 1
+        Do While True
             If FcEnd Then
                 Exit Do
             End If

@@ -314,10 +314,10 @@ BlockA:
 
         Dim PicName As String
         Dim I As Integer
-        A_main.ShowCursor(-1)
-        A_main.ShowCursor(0)
+        A_main.ShowCursor(True)
+        A_main.ShowCursor(False)
         If A_main.マウス使用 = False Then
-            A_main.ShowCursor(0)
+            A_main.ShowCursor(False)
         End If
         Try
             For I = 0 To 2

@@ -478,7 +478,7 @@ Dim FLNO As Integer
 ErrorTrap:
     FileClose(FLNO)
     ' End stops the whole application after the message.
-    MsgBox("データが不正です。(KAKURND1)", 48 + 0, "FileWrite")
+    MsgBox("データが不正です。(KAKURND1)", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "FileWrite")
     End
 End Sub
 #End Region
@@ -545,7 +545,7 @@ Dim FLNO As Integer
 
 ErrorTrap:
     FileClose(FLNO)
-    MsgBox("データが不正です。(KAKURND1)", 48 + 0, "FileRead")
+    MsgBox("データが不正です。(KAKURND1)", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "FileRead")
     End
 End Sub
 #End Region

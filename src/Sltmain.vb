@@ -424,7 +424,7 @@ Partial Public Class Sltmain
     Private Sub Sltmain_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
         If A_main.WaitSndUse Or A_main.音使用 Then A_uty.SndSTP()
         ' Shows the cursor again only when the mouse is not in use.
-        If A_main.マウス使用 = False Then A_main.ShowCursor(-1)
+        If A_main.マウス使用 = False Then A_main.ShowCursor(True)
         Dim r As New Rectangle(0, 0, 0, 0)
         ' An empty rectangle removes the cursor limit, so the mouse can reach the whole screen
         ' again.
