@@ -391,7 +391,7 @@ Module A_main
         SpKakType = 0
     End Sub
 
-    '===<< なぞり: a new game, for the drawing, 新規ゲーム and 本数設定 >>===
+    '===<< a new game, for the drawing, 新規ゲーム and 本数設定 >>===
 
     Public Sub RndDataInit()
         Dim n As Integer

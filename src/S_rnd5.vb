@@ -290,8 +290,8 @@ Public Class S_rnd5
             FONTSIZE = LB1.Font.Size
             .ShowColor = True
             ' Pinning MinSize and MaxSize to the current size means the dialog changes only face,
-            ' style and colour. The size is never stored, only the name and the bold and italic
-            ' flags.
+            ' style and colour. The size is never stored, only the name, the bold and italic
+            ' flags and the colour.
             .MinSize = FONTSIZE
             .MaxSize = FONTSIZE
             .Font = LB1.Font

@@ -52,8 +52,8 @@ Public Class S_sp8
 
             top55 = LB8.Top
 
-            ' DL_DATA and Gamen_Set only read the module-level settings, so any loading has to run
-            ' above them.
+            ' DL_DATA and Gamen_Set work from the module-level settings but do not load them, so
+            ' any loading has to run above them.
             Call KanriRead()
             Call KanRead1()
             Call KanRead2()

@@ -44,7 +44,7 @@ Public Class S_tr7
         Dim ansr As Long
         ansr = MsgBox("設定を登録しますか？", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "確認")
         If ansr = vbYes Then
-            ' CzSet to 0 first; the password dialog must leave it at 0 for saving to go on.
+            ' CzSgy to 0 first; the password dialog must leave it at 0 for saving to go on.
             CzSgy = 0
             S_tr7_p1.ShowDialog()
             If CzSgy <> 0 Then
@@ -100,7 +100,7 @@ e1:
         ansr = MsgBox("すべてのメニューをチェックしますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "オールチェック")
         If ansr = vbYes Then
             For i1 As Integer = 1 To 26
-                ' Nothing is written here; the boxes reach CzSet only when BT3 runs up_data.
+                ' Nothing is saved here; the boxes reach CzSet only when BT3 runs up_data.
                 CzSet(i1) = 0
                 CKX(i1).Checked = True
             Next

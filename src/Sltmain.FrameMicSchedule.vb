@@ -498,8 +498,8 @@ Partial Public Class Sltmain
     End Sub
     Private Sub Sltmain_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
 
-        ' While external data decides the start, start-lock and start clicks are skipped and only
-        ' the stop stages below are handled.
+        ' While external data decides the start, start-lock and start clicks are skipped; the stop
+        ' stages and everything below them still run.
         If OutOpx = True And OutStartSyu = 1 And OutReady = False Then GoTo splsm
         If OutOpx = True And OutStartSyu = 0 Then GoTo splsm
 
@@ -681,7 +681,7 @@ splsm:
             End If
 
 
-            ' Polling stops once a valid record is taken; the error path below also stops it.
+            ' Polling stops once a record flagged "1" is taken; the error path below also stops it.
             OutTmr.Enabled = False
             ' OutStartSyu 0 starts at once; otherwise OutReady lets a click or the microphone
             ' start the reels.

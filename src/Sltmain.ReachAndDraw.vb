@@ -47,7 +47,7 @@ Partial Public Class Sltmain
             ' The check runs only at the start of a pass, so the reach lasts at least リーチ時間 + 3
             ' seconds from 開始2 plus one more swing. Once it has passed, the target becomes SD3 and
             ' this is the last swing.
-            If 経過2 >= （リーチ時間 + 3） Then
+            If 経過2 >= (リーチ時間 + 3) Then
                 ReachTyuf = True                                     'リーチ中断フラグ＝TRUE
                 XSD = SD3
             End If
@@ -64,7 +64,7 @@ Partial Public Class Sltmain
                 Select Case DrmActLevel
                     Case 20     '加速中（第一速度まで）
                         ' Speeds up by TopINC each tick to twice TopSpeed3. For example, TopSpeed3
-                        ' = 20 and TopINC = 0.5 take 80 ticks to reach 40.
+                        ' = 20 and TopINC = 1 take 40 ticks to reach 40.
                         If NTopAdd3 < (2 * TopSpeed3) Then
                             NTopAdd3 = NTopAdd3 + TopINC
                         Else
@@ -81,9 +81,8 @@ Partial Public Class Sltmain
                     Case 23     '２／３減速
                         If KyokuSabun < HeSig Then
                             DrmActLevel = 24
-                            ' The speed drops in steps: 2×TopSpeed3, then half, then a quarter,
-                            ' then 5, 3 and 1. The thresholds 50, 15 and 5 only tighten, so a
-                            ' level never raises the speed again.
+                            ' The speed drops in steps: 2×TopSpeed3, then TopSpeed3 / 2, then
+                            ' TopSpeed3 / 4, then 5, 3 and 1.
                             NTopAdd3 = (TopSpeed3 / 2) '１／２減速
                         End If
                     Case 24     '１／２減速
@@ -130,16 +129,15 @@ Partial Public Class Sltmain
                     ' NTop3 is Long and NTopAdd3 is Single, so each step is rounded to a whole
                     ' pixel. Fractional acceleration only builds up in NTopAdd3.
                     NTop3 = NTop3 + NTopAdd3
-                    ' Keeps the strip offset inside (-HeGK, 0] so the image wraps around. Moving
-                    ' forward raises NTop3, so it only needs the upper bound.
+                    ' Keeps the strip offset inside (-HeGK, 0] so the image wraps around. In
+                    ' this branch NTop3 only rises, so it only needs the upper bound.
                     If NTop3 > 0 Then NTop3 = NTop3 - HeGK '無限ループ防止
                 Else
                     NTop3 = NTop3 - NTopAdd3
                     If NTop3 < -HeGK Then NTop3 = NTop3 + HeGK
                 End If
                 DRMG(2).Top = NTop3
-                ' Lets the form repaint and handle events between ticks. FcEnd can only change
-                ' through this.
+                ' Lets the form repaint and handle events between ticks.
                 Application.DoEvents()
                 If DrmActLevel = 29 Then Exit Do
             Loop
@@ -183,7 +181,7 @@ Partial Public Class Sltmain
             End If
             停止2 = timeGetTime                    'タイマー
             経過2 = (CDbl(停止2) - CDbl(開始2)) / 1000
-            If 経過2 >= （リーチ時間 + 3） Then
+            If 経過2 >= (リーチ時間 + 3) Then
                 ReachTyuf = True                                     'リーチ中断フラグ＝TRUE
                 XSD = SD3
             End If
@@ -298,7 +296,7 @@ Partial Public Class Sltmain
         ' RCHJUNB depends only on Drm_suu. For example, Drm_suu = 8 gives Int(12.5) = 12. The
         ' reach is forced only when this value and the random roll are both below リーチ確率.
         RCHJUNB = Int(100 * (1 / Drm_suu))                           '0<=RCHJUNB<=99 
-        RCHATARi = Int(100 * Rnd())                                  '0<=RCHATARi<99
+        RCHATARi = Int(100 * Rnd())                                  '0<=RCHATARi<=99
         If RCHJUNB < リーチ確率 Then
             If RCHATARi < リーチ確率 Then
                 SD2 = SD1  '第二リール側の数値をリーチにする
