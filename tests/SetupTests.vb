@@ -104,7 +104,7 @@ Public Class SetupTests
         HONSUU(3) = 0 : ATASUU(3) = 0 : KAK_P1(0) = 0 : ZENSUU = 0 : KAK_OUT1 = 0 : KAK_OUT2 = 0 : 残本数 = 0 : SpKakType = 0
         Drm_suu = 8
         Dim main As New Sltmain()
-        GetType(Sltmain).GetMethod("RndRelRead_MAIN", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, Nothing)
+        Invoke(main, "RndRelRead_MAIN")
         main.Dispose()
         Assert.Equal(20L, HONSUU(3))
         Assert.Equal(7L, ATASUU(3))
