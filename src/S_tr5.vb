@@ -76,7 +76,7 @@ Public Class S_tr5
         If OP1.Checked = True Then DisPlayMode = 0 : Sltmenu.Text = "すろろっと５"
         If OP2.Checked = True Then DisPlayMode = 1 : Sltmenu.Text = "すろろっと５ [DisPlay Mode 1]"
         If OP3.Checked = True Then DisPlayMode = 2 : Sltmenu.Text = "すろろっと５ [DisPlay Mode 2]"
-        WhyoTime = NUN1.Text
+        If IsNumeric(NUN1.Text) Then WhyoTime = NUN1.Text Else WhyoTime = NUN1.Value
         KanriWrite()
 
         ' Display modes 1 and 2 turn off start lock, multiple draw and external operation. Each

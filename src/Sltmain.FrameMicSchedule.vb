@@ -266,7 +266,7 @@ Partial Public Class Sltmain
                 If DRMACT = False Then
                     MaikuGRFHYO(6)
                     DRM_Start()
-
+                    Exit Sub
                 End If
 
             Else
@@ -497,6 +497,7 @@ Partial Public Class Sltmain
         GRFLL1.Dispose()
     End Sub
     Private Sub Sltmain_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+        If Application.OpenForms.Cast(Of Form).Any(Function(f) f.Modal And f IsNot Me) Then Exit Sub ' a modal screen over the drawing takes its clicks
 
         ' While external data decides the start, start-lock and start clicks are skipped; the stop
         ' stages and everything below them still run.

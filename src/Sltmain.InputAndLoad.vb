@@ -170,6 +170,7 @@ BlockK:
         End If
     End Sub
     Public Sub AllControl_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+        If Application.OpenForms.Cast(Of Form).Any(Function(f) f.Modal And f IsNot Me) Then Exit Sub ' a modal screen over the drawing takes its clicks
         Dim wkname As String = CType(sender, Control).Name
         ' Only the drums, the start labels and the heading pass. Clicks on any other control are
         ' dropped.
@@ -564,7 +565,7 @@ BlockA:
         BOT2.Width = LB1.Width
         BOT2.Height = LB1.Height
         ' BOT2 copies BOT1's final bold and italic style.
-        BOT2.Font = New Font(A_main.SBFONT, LBFON, BOT1.Font.Style)
+        BOT2.Font = New Font(A_main.MltStartFONT, LBFON, BOT1.Font.Style)
         ' 1 is bottom-left, 2 top-right, 3 bottom-right, and anything else is bottom-left at a
         ' fixed size.
         Select Case A_main.MltItch

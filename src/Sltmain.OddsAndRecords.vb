@@ -326,10 +326,10 @@ Private Function LBSTOCKHYO(NM As Integer) As Integer
     If MltStartBOLD = True Then
         ' Styles are only added to the current font, never removed, so bold set by an earlier call
         ' stays even when the flag is later False.
-        BOT2.Font = New System.Drawing.Font(SBFONT, BOT2.Font.Size, BOT2.Font.Style Or Drawing.FontStyle.Bold)
+        BOT2.Font = New System.Drawing.Font(MltStartFONT, BOT2.Font.Size, BOT2.Font.Style Or Drawing.FontStyle.Bold)
     End If
     If MltStartITALIC = True Then
-        BOT2.Font = New System.Drawing.Font(SBFONT, BOT2.Font.Size, BOT2.Font.Style Or Drawing.FontStyle.Italic)
+        BOT2.Font = New System.Drawing.Font(MltStartFONT, BOT2.Font.Size, BOT2.Font.Style Or Drawing.FontStyle.Italic)
     End If
 
     Select Case MltStartSet

@@ -41,6 +41,39 @@ Public Class DrawingTests
         End Using
     End Sub
 
+    ''' <summary>A click on the drawing while 当選状況 is open over it starts no draw; after it
+    ''' closes, a click and a key do.</summary>
+    <Fact>
+    Public Sub ClicksBehindTheModalPrizeTableStartNoDraw()
+        FreshGame()
+        Using ans As New MsgAnswer() With {.CloseScreens = False}
+            Dim m As New Sltmain()
+            m.Show()
+            Dim click As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
+            ' The result of a draw behind the table is closed, so that the test goes on and fails.
+            Dim results As New Timer With {.Interval = 50, .Enabled = True}
+            AddHandler results.Tick, Sub() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = "SltHyo")?.Close()
+            Dim t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   Dim table = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = "Ata_hyo")
+                                   If table Is Nothing Then Return
+                                   t.Stop()
+                                   m.AllControl_MouseDown(m.Drmg0, click)
+                                   Invoke(m, "Sltmain_MouseDown", m, click)
+                                   table.Close()
+                               End Sub
+            t.Start()
+            Key(m, Keys.Space)
+            results.Stop()
+            ans.CloseScreens = True
+            Assert.Empty(LogRecords())
+            m.AllControl_MouseDown(m.Drmg0, click)
+            Key(m, Keys.Return)
+            m.Close()
+        End Using
+        Assert.Equal(2, LogRecords().Count)
+    End Sub
+
     ''' <summary>A click on a row of 当選状況 or of a multi-draw's results closes the screen, and
     ''' nothing else: the click is sent to Mono's rows control as the window system sends it.</summary>
     <Fact>
@@ -61,13 +94,20 @@ Public Class DrawingTests
     <Fact>
     Public Sub MultiDrawBatchesCountAndLogEveryDraw()
         FreshGame()
-        MltUse = 2 : MltMax = 3 : MltResHYo = 1 : KanSetD()
+        ' The stock label takes its face from 複数抽選 (KANKYOD.REC), the start label from 画面.
+        MltUse = 2 : MltMax = 3 : MltResHYo = 1 : MltStartFONT = "IPAPGothic" : MltStartBOLD = False : KanSetD()
+        MltStartFONT = ""
         ' Every tier used up: the draws lose while losses are left.
         Array.Copy(HONSUU, ATASUU, 16) : RndSetWrite()
         Using ans As New MsgAnswer()
             Dim m As New Sltmain()
             m.Show()
-            Key(m, Keys.Right) : Key(m, Keys.Right)
+            Key(m, Keys.Right)
+            Assert.Equal("IPAPGothic", m.BOT2.Font.Name)
+            MltStartBOLD = True
+            Key(m, Keys.Right)
+            Assert.Equal("IPAPGothic|True", m.BOT2.Font.Name & "|" & m.BOT2.Font.Bold)
+            Assert.Equal(New Font(SBFONT, 9).Name, m.BOT1.Font.Name)
             Assert.Equal(3, MltGoSuu)
             Key(m, Keys.Back)
             Assert.Equal(1, MltGoSuu)
@@ -200,6 +240,34 @@ Public Class DrawingTests
         IO.File.WriteAllBytes(IO.Path.Combine(TestFolder.Dir, "MK1.WAV"), Wav(100).Take(2044).ToArray())
         Using m As New Sltmain()
             Assert.True(CBool(Invoke(m, "RealVoiceAnz")))
+        End Using
+        ' Escape during a draw that a voice started closes the screen once, with no microphone report.
+        停止時間 = 30 : KanSet1()
+        Environment.SetEnvironmentVariable("WINMM_MIC", loud)
+        Using ans As New MsgAnswer()
+            Dim m As New Sltmain()
+            m.Show()
+            Dim t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   If Not CBool(Field(m, "DRMACT")) Then Return
+                                   t.Stop()
+                                   Key(m, Keys.Escape)
+                               End Sub
+            t.Start()
+            Assert.True(MsgAnswer.PumpUntil(Function() m.IsDisposed, 30))
+            Environment.SetEnvironmentVariable("WINMM_MIC", Nothing)
+            Assert.Contains(ans.Shown, Function(s) s.Contains("強制終了しますか？"))
+            Assert.DoesNotContain(ans.Shown, Function(s) s.Contains("マイク"))
+        End Using
+        ' A recording with no samples reports a dead microphone and closes the screen.
+        Using ans As New MsgAnswer()
+            Dim m As New Sltmain()
+            m.Show()
+            Assert.True(MsgAnswer.PumpUntil(Function() CInt(Field(m, "SndCnt")) > 0, 5))
+            GetType(Sltmain).GetField("SndCnt", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(m, 19)
+            IO.File.WriteAllBytes(IO.Path.Combine(TestFolder.Dir, "MK1.WAV"), Wav(0).Take(44).ToArray())
+            Assert.True(MsgAnswer.PumpUntil(Function() m.IsDisposed, 5))
+            Assert.Contains("マイクの異常|マイクが機能していません！", ans.Shown)
         End Using
     End Sub
 

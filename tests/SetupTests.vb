@@ -66,6 +66,23 @@ Public Class SetupTests
         Assert.Equal(0L, New IO.FileInfo(LogFlName).Length)
     End Sub
 
+    ''' <summary>設定初期化・動作: 実行(X) registers the result time that the box holds, an emptied box's too.</summary>
+    <Fact>
+    Public Sub OperatingModeRegistersTheResultTimeTheBoxHolds()
+        FreshGame()
+        For Each c In {("20", 20), ("2", 2), ("", 2)}
+            Using ans As New MsgAnswer()
+                Dim f As New S_tr5()
+                f.Show()
+                f.NUN1.Controls.OfType(Of TextBox).Single().Text = c.Item1 ' as typed
+                f.CK2.Checked = True
+                f.CmdX.PerformClick()
+            End Using
+            WhyoTime = 0 : KanriRead()
+            Assert.Equal(c.Item2, WhyoTime)
+        Next
+    End Sub
+
     ''' <summary>
     ''' Every group written by KanSetX reads back through KanReadX: after all values are changed in
     ''' memory, each value is either back to what was written or still the changed one (not in a
