@@ -509,22 +509,22 @@ Partial Public Class Sltmain
         ' the cursor shows the state.
         If e.Button = Windows.Forms.MouseButtons.Right And StartLock = 1 And StartLockReady = False Then
             StartLockReady = True
-            Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\go2.ico")
+            Me.Cursor = GoCur
             Exit Sub
         End If
         If e.Button = Windows.Forms.MouseButtons.Right And StartLock = 1 And StartLockReady = True Then
             StartLockReady = False
-            Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\wait2.ico")
+            Me.Cursor = WaitCur
             Exit Sub
         End If
         If e.Button = Windows.Forms.MouseButtons.Middle And StartLock = 2 And StartLockReady = False Then
             StartLockReady = True
-            Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\go2.ico")
+            Me.Cursor = GoCur
             Exit Sub
         End If
         If e.Button = Windows.Forms.MouseButtons.Middle And StartLock = 2 And StartLockReady = True Then
             StartLockReady = False
-            Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\wait2.ico")
+            Me.Cursor = WaitCur
             Exit Sub
         End If
 
@@ -691,7 +691,7 @@ splsm:
             Else
                 '差し込み分岐
                 OutReady = True
-                Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\go2.ico")
+                Me.Cursor = GoCur
 
             End If
 

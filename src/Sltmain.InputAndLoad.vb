@@ -66,13 +66,13 @@ Partial Public Class Sltmain
                 ' Exit Sub keeps the arrow from falling through to the multi-count keys below.
                 If e.KeyCode = Keys.Down And A_main.StartLock >= 1 Then
                     StartLockReady = True
-                    Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "\go2.ico")
+                    Me.Cursor = GoCur
                     Exit Sub
                 End If
 
                 If e.KeyCode = Keys.Up And A_main.StartLock >= 1 Then
                     StartLockReady = False
-                    Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "\wait2.ico")
+                    Me.Cursor = WaitCur
                     Exit Sub
                 End If
 
@@ -193,25 +193,25 @@ BlockK:
             ' button. The keyboard uses Down and Up for any StartLock of 1 or more.
             If e.Button = Windows.Forms.MouseButtons.Right And A_main.StartLock = 1 And StartLockReady = False Then
                 StartLockReady = True
-                Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "\go2.ico")
+                Me.Cursor = GoCur
                 Exit Sub
             End If
 
             If e.Button = Windows.Forms.MouseButtons.Right And A_main.StartLock = 1 And StartLockReady = True Then
                 StartLockReady = False
-                Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "\wait2.ico")
+                Me.Cursor = WaitCur
                 Exit Sub
             End If
 
             If e.Button = Windows.Forms.MouseButtons.Middle And A_main.StartLock = 2 And StartLockReady = False Then
                 StartLockReady = True
-                Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "\go2.ico")
+                Me.Cursor = GoCur
                 Exit Sub
             End If
 
             If e.Button = Windows.Forms.MouseButtons.Middle And A_main.StartLock = 2 And StartLockReady = True Then
                 StartLockReady = False
-                Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "\wait2.ico")
+                Me.Cursor = WaitCur
                 Exit Sub
             End If
 
