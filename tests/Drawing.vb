@@ -19,6 +19,10 @@ Friend Module Drawing
         Return GetType(Sltmain).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(m)
     End Function
 
+    Public Sub SetField(m As Sltmain, name As String, value As Object)
+        GetType(Sltmain).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(m, value)
+    End Sub
+
     Public Sub Key(m As Sltmain, k As Keys)
         Invoke(m, "Sltmain_KeyDown", m, New KeyEventArgs(k))
     End Sub

@@ -264,7 +264,7 @@ Public Class DrawingTests
             Dim m As New Sltmain()
             m.Show()
             Assert.True(MsgAnswer.PumpUntil(Function() CInt(Field(m, "SndCnt")) > 0, 5))
-            GetType(Sltmain).GetField("SndCnt", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(m, 19)
+            SetField(m, "SndCnt", 19)
             IO.File.WriteAllBytes(IO.Path.Combine(TestFolder.Dir, "MK1.WAV"), Wav(0).Take(44).ToArray())
             Assert.True(MsgAnswer.PumpUntil(Function() m.IsDisposed, 5))
             Assert.Contains("マイクの異常|マイクが機能していません！", ans.Shown)
@@ -301,7 +301,7 @@ Public Class DrawingTests
         ATASUU(0) = 1 : KAK_P1(0) = 0.99 : RndSetWrite()
         Dim m As New Sltmain()
         For i = 1 To 20
-            GetType(Sltmain).GetField("NiniAtari", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(m, 1S)
+            SetField(m, "NiniAtari", 1S)
             Invoke(m, "RndRelRead_MAIN")
             Invoke(m, "確率調整")
             Assert.NotEqual(1, CInt(Field(m, "SDnum")))
@@ -390,7 +390,7 @@ Public Class DrawingTests
                 Dim m As New Sltmain()
                 m.Show()
                 ' A reel that never stops is ended after a minute, so the result is missing.
-                Using watchdog As New Threading.Timer(Sub(o) GetType(Sltmain).GetField("FcEnd", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(m, True), Nothing, 60000, Threading.Timeout.Infinite)
+                Using watchdog As New Threading.Timer(Sub(o) SetField(m, "FcEnd", True), Nothing, 60000, Threading.Timeout.Infinite)
                     Key(m, Keys.Return)
                 End Using
                 m.Close()
